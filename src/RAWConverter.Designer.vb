@@ -1,0 +1,62 @@
+Partial Class RAWConverter
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewPercentageColumn1 As Dalritec.DataGridViewPercentageColumn
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents tiProgress As System.Windows.Forms.Timer
+    Friend WithEvents PnlMain As System.Windows.Forms.Panel
+    Friend WithEvents tbMaximize As System.Windows.Forms.PictureBox
+    Friend WithEvents tbMinimize As System.Windows.Forms.PictureBox
+    Friend WithEvents tbClose As System.Windows.Forms.PictureBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnConvert As System.Windows.Forms.Button
+    Friend WithEvents CPUCores As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents BtnUnselect As System.Windows.Forms.Button
+    Friend WithEvents BtnSelectAll As System.Windows.Forms.Button
+    Friend WithEvents BtnEncode As System.Windows.Forms.Button
+    Friend WithEvents PnlBottom As System.Windows.Forms.Panel
+    Friend WithEvents PicBorderTopGrid As System.Windows.Forms.PictureBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents PnlParams As System.Windows.Forms.Panel
+    Friend WithEvents AddDirectoryConvertAndBackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddDirectoryAndGoBackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnClear As System.Windows.Forms.Button
+    Friend WithEvents TxtDestination As System.Windows.Forms.TextBox
+    Friend WithEvents LblDestination As System.Windows.Forms.Label
+    Friend WithEvents BtnSetOutput As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents PnlActionAfter As System.Windows.Forms.Panel
+    Friend WithEvents CmbPostAction As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ChkDeleteSources As System.Windows.Forms.CheckBox
+    Friend WithEvents cEncode As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents cFilename As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cResolution As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cColorSpace As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCodec As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cSize As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cState As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cStatus As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PanelPreview As System.Windows.Forms.Panel
+    Friend WithEvents pic_preview2 As System.Windows.Forms.PictureBox
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents pic_preview1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+
+End Class
