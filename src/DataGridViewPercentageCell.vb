@@ -81,3 +81,15 @@ Public Class DataGridViewPercentageCell
 
 
 End Class
+
+''' <SUMMARY>
+''' A column whose cells are DataGridViewPercentageCell.
+''' </SUMMARY>
+Public Class DataGridViewPercentageColumn
+    Inherits DataGridViewColumn
+
+    Public Sub New()
+        MyBase.New(New DataGridViewPercentageCell())
+    End Sub
+
+End Class

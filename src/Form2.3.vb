@@ -202,23 +202,23 @@ Handles DataGridView1.CellClick
                 ' Only the extension text is swapped, e.g. D:\clip.mxf with ProRes422 becomes
                 ' D:\clip_DALRITEC_ProRes422.mov; an unlisted preset leaves EncodedFile unchanged.
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ASORIG" & Video.Extension)
-            Case Preset.ProRes4444
+            Case Preset.Apple_ProRes_4444
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes4444.mov")
-            Case Preset.ProRes422HQ
+            Case Preset.Apple_ProRes_422_HQ
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes422HQ.mov")
-            Case Preset.ProRes422
+            Case Preset.Apple_ProRes_422
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes422.mov")
-            Case Preset.ProRes422LT
+            Case Preset.Apple_ProRes_422_LT
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes422LT.mov")
-            Case Preset.ProRes422_Proxy
+            Case Preset.Apple_ProRes_422_Proxy
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes422Proxy.mov")
-            Case Preset.DNxHD_220M
+            Case Preset.Avid_DNxHD_220M
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_DNxHD_220M.mov")
-            Case Preset.DNxHD_180M
+            Case Preset.Avid_DNxHD_175M
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_DNxHD_180M.mov")
-            Case Preset.DNxHD_120M
+            Case Preset.Avid_DNxHD_90M
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_DNxHD_120M.mov")
-            Case Preset.DNxHD_60M
+            Case Preset.Avid_DNxHD_60M
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_DNxHD_60M.mov")
             Case Preset.XDCAM_HD_50M
                 Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_XDCAM_HD_50M.mxf")
@@ -319,7 +319,7 @@ Handles DataGridView1.CellClick
             DataGridView1.Rows(i).Cells("cOutput").ReadOnly = True
         Next
         tiProgress.Enabled = True
-        Dim ThreadEnc As Action = AddressOf Encode.Run
+        Dim ThreadEnc As Action = AddressOf EncodeVideo
         ' Encode.Run runs on a thread-pool thread so the form stays responsive; the timer polls
         ' the Video objects for progress instead of Run touching controls.
         ThreadEnc.BeginInvoke(Nothing, Nothing)

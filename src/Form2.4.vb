@@ -22,10 +22,6 @@ Partial Public Class Form2
         XDCAM_HD_50M
     End Enum
 
-    Public Class GridCustomStyle
-        Inherits ProfessionalColorTable
-
-    End Class
 
 
     ''' <summary>
@@ -460,7 +456,11 @@ Partial Public Class Form2
     End Sub
 
     Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        fPresets.Show()
     End Sub
+
+End Class
+
+Public Class GridCustomStyle
+    Inherits ProfessionalColorTable
 
 End Class

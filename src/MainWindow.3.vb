@@ -213,9 +213,9 @@ Partial Public Class MainWindow
         ' video's EncodingStart up to now.
         If Videos.Count > 0 Then
             Dim i As Short = DataGridView1.CurrentRow.Index
-            LblTime1Value.Text = SecondsToTime(DateDiff(DateInterval.Second, Videos(DataGridView1.CurrentRow.Index).EncodingStart, Now))
-            LblTime2Value.Text = SecondsToTime(Videos(i).EncodingRemainingSecs)
-            LblTime3Value.Text = SecondsToTime(Videos(i).EncodingEstimatedSecs)
+            LblTime1Value.Text = Util.SecondsToTime(DateDiff(DateInterval.Second, Videos(DataGridView1.CurrentRow.Index).EncodingStart, Now))
+            LblTime2Value.Text = Util.SecondsToTime(Videos(i).EncodingRemainingSecs)
+            LblTime3Value.Text = Util.SecondsToTime(Videos(i).EncodingEstimatedSecs)
         End If
 
     End Sub
@@ -365,7 +365,7 @@ Partial Public Class MainWindow
 
         ' Time is frame divided by the whole-number frame rate, e.g. frame 50 at 25 fps is 2
         ' seconds. CInt rounds 29.97 to 30.
-        LblTimeStart.Text = "( " & SecondsToTime(HScrollBar1.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
+        LblTimeStart.Text = "( " & Util.SecondsToTime(HScrollBar1.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
         Videos(DataGridView1.CurrentRow.Index).EncodingStartAt = HScrollBar1.Value
     End Sub
 
@@ -376,7 +376,7 @@ Partial Public Class MainWindow
 
         FrameEnd.Value = HScrollBar2.Value
 
-        LblTimeEnd.Text = "( " & SecondsToTime(HScrollBar2.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
+        LblTimeEnd.Text = "( " & Util.SecondsToTime(HScrollBar2.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
         Videos(DataGridView1.CurrentRow.Index).EncodingEndAt = HScrollBar2.Value
 
         TIThumbnail.Enabled = False
@@ -385,14 +385,14 @@ Partial Public Class MainWindow
 
     Private Sub Framestart_ValueChanged(sender As Object, e As EventArgs) Handles FrameStart.ValueChanged
         HScrollBar1.Value = FrameStart.Value
-        LblTimeStart.Text = "( " & SecondsToTime(HScrollBar1.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
+        LblTimeStart.Text = "( " & Util.SecondsToTime(HScrollBar1.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
         TIThumbnail.Enabled = False
         TIThumbnail.Enabled = True
     End Sub
 
     Private Sub FrameEnd_ValueChanged(sender As Object, e As EventArgs) Handles FrameEnd.ValueChanged
         HScrollBar2.Value = FrameEnd.Value
-        LblTimeEnd.Text = "( " & SecondsToTime(HScrollBar2.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
+        LblTimeEnd.Text = "( " & Util.SecondsToTime(HScrollBar2.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
         TIThumbnail.Enabled = False
         TIThumbnail.Enabled = True
     End Sub
@@ -476,7 +476,7 @@ Partial Public Class MainWindow
         RedVideo.EncodingFramerate = My.Settings.RAWDefaultFramerate
         ' Duration is the still count divided by the default frame rate, e.g. 240 stills at 24 fps
         ' gives 10 s.
-        RedVideo.Duration = SecondsToTime(CInt((RedVideo.RAWFiles.Count) / RedVideo.Framerate))
+        RedVideo.Duration = Util.SecondsToTime(CInt((RedVideo.RAWFiles.Count) / RedVideo.Framerate))
         ' The path is cleared here, and REDpre puts the source path back after this call.
         RedVideo.File = ""
         RedVideo.IsRawSequence = True

@@ -540,7 +540,7 @@ Partial Public Class RAWConverter
         ' EndInvoke is never called, so results and exceptions from these calls are not observed
         ' here.
         For cpur = 0 To CPUCores.Value - 1
-            Dim tAsyncConvertImage As Action = AddressOf Me.AsyncConvertImage
+            Dim tAsyncConvertImage As Action = AddressOf Me.ConvertFiles
             Dim voidConvertImage As IAsyncResult = tAsyncConvertImage.BeginInvoke(Nothing, Nothing)
         Next
     End Sub

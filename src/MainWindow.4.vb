@@ -1,0 +1,306 @@
+Imports System.IO
+Imports System.Threading
+
+Partial Public Class MainWindow
+    Inherits Form
+
+    ''' <summary>
+    ''' The output presets. The names shared with Dalritec.Preset.ePresetName keep its order, so a
+    ''' combo index and a Preset.Name agree; the premium-only ones follow.
+    ''' </summary>
+    Public Enum Preset
+        As_Original
+        Apple_ProRes_422
+        Avid_DNxHD_220M
+        Avid_DNxHD_175M
+        Avid_DNxHD_145M
+        Avid_DNxHD_100M
+        Avid_DNxHD_90M
+        Avid_DNxHD_60M
+        Avid_DNxHD_36M
+        XDCAM_HD_50M
+        H264_H444
+        H264_H422
+        H264_HQ
+        H264_BASE
+        H264_PROXY
+        RAW_VIDEO
+        Apple_ProRes_4444
+        H265_HEVC_HQ
+        H265_HEVC_RQ
+        H265_HEVC_SQ
+    End Enum
+
+    ''' <summary>
+    ''' The bundled RAW decoder, written beside the converter by Form1_Load and run by
+    ''' RAWConverter.
+    ''' </summary>
+    Public _dcraw As String = ""
+
+    ''' <summary>
+    ''' Puts the video's trim range, times, output file, frame rate and velocity into the detail
+    ''' panels.
+    ''' </summary>
+    Public Sub PutVideoDetailPanels(Video As Video)
+        Dim lastFrame As Integer = CInt(Video.Framerate * Video.DurationInSeconds)
+
+        Try
+            HScrollBar1.Minimum = 0
+            FrameStart.Minimum = HScrollBar1.Minimum
+            HScrollBar1.Maximum = lastFrame
+            HScrollBar1.Value = 0
+        Catch ex As Exception
+        End Try
+        If Video.EncodingStartAt > 0 Then
+            HScrollBar1.Value = Video.EncodingStartAt
+            FrameStart.Value = Video.EncodingStartAt
+        Else
+            FrameStart.Maximum = lastFrame
+            FrameStart.Value = HScrollBar1.Value
+            LblTimeStart.Text = "( " & Util.SecondsToTime(HScrollBar1.Value / CInt(Video.Framerate)) & " )"
+        End If
+
+        Try
+            ' The end range starts at the start frame, so the end can't be set before it.
+            HScrollBar2.Minimum = HScrollBar1.Value
+            FrameEnd.Minimum = HScrollBar2.Minimum
+            HScrollBar2.Maximum = lastFrame
+        Catch ex As Exception
+        End Try
+        If Video.EncodingEndAt < lastFrame Then
+            HScrollBar2.Value = Video.EncodingEndAt
+            FrameEnd.Value = Video.EncodingEndAt
+        Else
+            FrameEnd.Minimum = 0
+            FrameEnd.Maximum = lastFrame
+            FrameEnd.Value = lastFrame
+        End If
+        LblTimeEnd.Text = "( " & Util.SecondsToTime(HScrollBar2.Value / CInt(Video.Framerate)) & " )"
+        TxtDestinationFile.Text = Video.EncodedFile
+        FPS.Value = CInt(Video.EncodingFramerate)
+        Velocity.Value = CInt(Video.EncodingVelocity)
+    End Sub
+
+    ''' <summary>
+    ''' The start thumbnail, at the time the start label shows ("( time )").
+    ''' </summary>
+    Public Sub ShowThumbnailStart()
+        ShowThumbnail(LblTimeStart.Text.Trim.Replace("(", "").Replace(")", "").Replace(" ", ""), ThumbnailStart)
+    End Sub
+
+    ''' <summary>
+    ''' Has the converter write one 320x240 JPEG of the selected video at Position (a time) and
+    ''' loads it into Pic. WaitForExit blocks the caller until the file is written.
+    ''' </summary>
+    Public Sub ShowThumbnail(ByVal Position As String, ByVal Pic As PictureBox)
+        Dim thumbnailFile As String = myLocalAppDataFolder & "\temp\DalritecThumbnailPos.jpg"
+        Dim converter As New ProcessStartInfo() With {.FileName = _ffmpeg}
+        converter.Arguments = "  -ss " & Position & " -i """ & Videos(DataGridView1.CurrentRow.Index).File & """ -f mjpeg -t 1 -r 1 -y -s 320x240 """ & thumbnailFile & """"
+        converter.UseShellExecute = False
+        converter.RedirectStandardError = True
+        converter.CreateNoWindow = True
+        Dim p As Process = Process.Start(converter)
+        p.StandardError.ReadToEnd()
+        p.WaitForExit()
+        p.Close()
+
+        Pic.Load(thumbnailFile)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the start and end thumbnails in the previews panel.
+    ''' </summary>
+    Public Sub ponPreviews()
+        picPreview1.Image = ThumbnailStart.Image
+        picPreview2.Image = ThumbnailEnd.Image
+    End Sub
+
+    ''' <summary>
+    ''' Runs on a worker started by BtnEncode_Click; tiProgress shows what it writes into Videos.
+    ''' Each checked row whose video has not finished is encoded, in grid order, to each output
+    ''' preset named in its cOutputs cell (names joined by ";"). Rows must be in step with Videos.
+    ''' </summary>
+    Public Sub DoEncode()
+        CancelTiProgress = False
+        Encoding = True
+        For i As Integer = 0 To DataGridView1.Rows.Count - 1
+            Dim v As Video = Videos(i)
+            If Not CBool(DataGridView1.Rows(i).Cells("cEncode").Value) OrElse v.EncodingFinished Then Continue For
+            CurrentVideoEncoding = i
+            v.EncodingStart = Now
+            v.Encoding = True
+            Dim canceled As Boolean = False
+
+            Dim outputs As String = CStr(DataGridView1.Rows(i).Cells("cOutputs").Value) & ""
+            For Each outputName As String In outputs.Split(";"c)
+                If outputName.Trim = "" Then Continue For
+                v.Preset = [Enum].Parse(GetType(Preset), outputName.Trim)
+                If Not v.EncodedFileManualSpecified Then SetDefaultDestinationFile(v)
+                canceled = Not RunConverter(v, EncodingArguments(v))
+                If canceled Then Exit For
+            Next
+
+            v.Encoding = False
+            v.EncodingEnd = Now
+            If Not canceled Then
+                v.EncodingCompleteInSecs = DateDiff(DateInterval.Second, v.EncodingStart, v.EncodingEnd)
+                v.EncodingFinished = True
+            End If
+        Next
+        Encoding = False
+        CancelTiProgress = True
+    End Sub
+
+    ''' <summary>
+    ''' The converter's arguments for the video's current Preset, as Form2.EncodeVideo builds
+    ''' them: trim with -ss/-t, threads from CPUCores, -r when the frame rate changes, the speed
+    ''' filters for Velocity and the colour matrix conversion, stream copy when nothing filters.
+    ''' Returns the converter to run in FileName.
+    ''' </summary>
+    Private Function EncodingArguments(v As Video) As ProcessStartInfo
+        Dim info As New ProcessStartInfo() With {.FileName = _ffmpeg}
+        Dim args As String = ""
+
+        If v.IsRawSequence Then
+            ' The frames, in RAWFiles order, each shown for one frame at the sequence's rate.
+            Dim list As String = myLocalAppDataFolder & "\temp\Dalritec\sequence.txt"
+            Dim lines As New List(Of String)
+            For Each frame As RAWFile In v.RAWFiles
+                Dim frameFile As String = If(frame.EncodedFile, frame.File).ToString.Replace("\", "/")
+                lines.Add("file '" & frameFile.Replace("'", "'\''") & "'")
+                lines.Add("duration " & (1 / v.Framerate).ToString(Globalization.CultureInfo.InvariantCulture))
+            Next
+            File.WriteAllLines(list, lines)
+            args = " -f concat -safe 0 -i """ & list & """"
+            If v.RAWAddAudioFile <> "" Then args &= " -i """ & v.RAWAddAudioFile & """"
+            args &= " -r " & v.Framerate.ToString(Globalization.CultureInfo.InvariantCulture)
+        Else
+            If v.EncodingStartAt > 0 Then args = " -ss " & Util.SecondsToTime2Digit(Math.Round(v.EncodingStartAt / CInt(v.Framerate), 2))
+            args &= " -i """ & v.File & """"
+            If v.EncodingEndAt < (v.Framerate * v.DurationInSeconds) Then
+                args &= " -t " & Math.Round((v.EncodingEndAt / v.Framerate) - (v.EncodingStartAt / v.Framerate), 2).ToString().Replace(",", ".")
+            End If
+        End If
+        args &= " -threads " & CPUCores.Value.ToString() & " -y "
+        If CInt(v.Framerate) <> CInt(v.EncodingFramerate) Then
+            args &= " -r " & v.EncodingFramerate.ToString(Globalization.CultureInfo.InvariantCulture)
+        End If
+
+        Dim filters As New List(Of String)
+        Dim audioFilter As String = ""
+        If v.EncodingVelocity <> 100 Then
+            ' Speed is a percentage: 200 gives setpts=0.5*PTS and atempo=2.
+            filters.Add("setpts=" & Math.Round(100 / v.EncodingVelocity, 2).ToString.Replace(",", ".") & "*PTS")
+            audioFilter = " -af ""atempo=" & Math.Round(v.EncodingVelocity / 100, 1).ToString.Replace(",", ".") & """"
+        End If
+        Dim matrices() As String = {"", "bt601:bt709", "bt709:bt601", "smpte240m:bt709", "smpte240m:bt601", "fcc:bt709", "fcc:bt601"}
+        If v.ColormatrixIndex > 0 AndAlso v.ColormatrixIndex < matrices.Length Then filters.Add("colormatrix=" & matrices(v.ColormatrixIndex))
+        If filters.Count > 0 Then args &= " -vf """ & String.Join(",", filters) & """" & audioFilter
+
+        ' Streams are copied only at normal speed, because the speed filters need re-encoding.
+        Dim _Audio As String = If(v.EncodingVelocity = 100, " -acodec copy ", "")
+        Dim _Video As String = If(filters.Count = 0, " -c:v copy ", "")
+
+        ' DNxHD and XDCAM take 1920x1080 or 1280x720 only; other sizes are scaled to the nearer.
+        Dim rez As String = ""
+        If Not {"1920x1080", "1280x720"}.Contains(v.ResolutionW & "x" & v.ResolutionH) Then
+            rez = If(v.ResolutionH < 720, " -s 1280x720", " -s 1920x1080")
+        End If
+
+        Select Case v.Preset
+            Case Preset.As_Original
+                args &= _Video & _Audio
+            Case Preset.Apple_ProRes_4444
+                args &= " -vcodec prores  -pix_fmt yuv444p10 " & _Audio
+                info.FileName = _ffmbc
+            Case Preset.Apple_ProRes_422
+                args &= " -vcodec prores -profile:v 2 " & _Audio
+            Case Preset.Avid_DNxHD_220M, Preset.Avid_DNxHD_175M, Preset.Avid_DNxHD_145M, Preset.Avid_DNxHD_100M, Preset.Avid_DNxHD_90M, Preset.Avid_DNxHD_60M, Preset.Avid_DNxHD_36M
+                ' The bit rate is in the preset's name, e.g. Avid_DNxHD_145M gives 145000k.
+                Dim mbps As String = v.Preset.ToString.Replace("Avid_DNxHD_", "").Replace("M", "")
+                args &= rez & " -vcodec dnxhd -pix_fmt yuv422p -b:v " & mbps & "000k " & _Audio
+            Case Preset.XDCAM_HD_50M
+                ' MXF has to be the real frame rate, and interlaced.
+                args &= rez & " -r " & v.Framerate.ToString(Globalization.CultureInfo.InvariantCulture) & " -flags +ildct+ilme -tff -target xdcamhd422 -acodec pcm_s24le -ar 48000 -ac 1 "
+                info.FileName = _ffmbc
+            Case Preset.H264_H444
+                args &= " -vcodec libx264 -profile:v high444 -pix_fmt yuv444p " & _Audio
+            Case Preset.H264_H422
+                args &= " -vcodec libx264 -profile:v high422 -pix_fmt yuv422p " & _Audio
+            Case Preset.H264_HQ
+                args &= " -vcodec libx264 -profile:v high -pix_fmt yuv420p -crf 18 " & _Audio
+            Case Preset.H264_BASE
+                args &= " -vcodec libx264 -profile:v baseline -pix_fmt yuv420p " & _Audio
+            Case Preset.H264_PROXY
+                args &= " -vcodec libx264 -profile:v baseline -pix_fmt yuv420p -b:v 800k " & _Audio
+            Case Preset.RAW_VIDEO
+                args &= " -vcodec rawvideo " & _Audio
+            Case Preset.H265_HEVC_HQ
+                args &= " -vcodec libx265 -crf 18 " & _Audio
+            Case Preset.H265_HEVC_RQ
+                args &= " -vcodec libx265 -crf 23 " & _Audio
+            Case Preset.H265_HEVC_SQ
+                args &= " -vcodec libx265 -crf 28 " & _Audio
+        End Select
+
+        info.Arguments = args & " """ & v.EncodedFile & """"
+        Return info
+    End Function
+
+    ''' <summary>
+    ''' Runs the converter and follows its "frame=" lines into the video's Progress, remaining and
+    ''' estimated seconds. Returns False when the user cancelled (RequestedCancel), which stops
+    ''' the converter.
+    ''' </summary>
+    Private Function RunConverter(v As Video, info As ProcessStartInfo) As Boolean
+        info.UseShellExecute = False
+        info.RedirectStandardError = True
+        info.CreateNoWindow = True
+
+        Dim totalFrames As Double = If(v.IsRawSequence, v.RAWFiles.Count, v.NewDurationInSeconds * v.Framerate)
+        Dim p As Process = Process.Start(info)
+        Dim sErr As StreamReader = p.StandardError
+        Dim reading As Boolean = True
+        Dim started As Nullable(Of DateTime)
+        Dim startFrames As Integer = 0
+
+        While Not sErr.EndOfStream
+            reading = False
+            Dim S As String = sErr.ReadLine()
+            If S.ToLower().Contains("frame=") AndAlso S.Contains("fps") AndAlso totalFrames > 0 Then
+                S = S.Replace(" ", "")
+                Dim frameText As String = S.Substring(S.IndexOf("frame=") + "frame=".Length)
+                Dim frames As Integer = CInt(frameText.Substring(0, frameText.IndexOf("fps")))
+
+                v.Progress = Math.Min(100, CInt(frames * 100 / totalFrames))
+                ' The first status line only sets the baseline, so start-up time is left out of
+                ' the per-frame speed.
+                If started Is Nothing Then
+                    started = Now
+                    startFrames = frames
+                ElseIf frames > startFrames Then
+                    Dim msPerFrame As Double = (Now - started.Value).TotalMilliseconds / (frames - startFrames)
+                    v.EncodingEstimatedSecs = CShort(Math.Min(Short.MaxValue, totalFrames * msPerFrame / 1000))
+                    v.EncodingRemainingSecs = CShort(Math.Min(Short.MaxValue, Math.Max(0, totalFrames - frames) * msPerFrame / 1000))
+                End If
+            End If
+
+            If v.RequestedCancel Then
+                v.Progress = 0
+                p.Kill()
+                v.Encoding = False
+                v.RequestedCancel = False
+                p.Close()
+                Return False
+            End If
+        End While
+        If reading Then
+            If v.CannotConvertToPreset Is Nothing Then v.CannotConvertToPreset = New List(Of Preset)
+            v.CannotConvertToPreset.Add(v.Preset)
+        End If
+        p.WaitForExit()
+        p.Close()
+        Return True
+    End Function
+
+End Class

@@ -1,0 +1,58 @@
+' Stand-in for a program that the application bundles for Windows (the converter, the RAW
+' decoder): it runs the Debian program that does the same job (RealTool, set by the project that
+' builds this file) with the same arguments, the standard streams passed through, and returns
+' its exit code. Windows paths become this system's paths, and where the bundled converter took
+' options of its own, the Debian program gets the options that do the same.
+Imports System.Diagnostics
+Imports System.Linq
+
+Module HandOn
+
+    Function Main(args As String()) As Integer
+        Dim handed As List(Of String) = Translate(args.Select(Function(a) a.Replace("\", "/")).ToList())
+        Dim info As New ProcessStartInfo(RealTool, String.Join(" ", handed.Select(AddressOf Quote))) With {.UseShellExecute = False}
+        Using tool As Process = Process.Start(info)
+            tool.WaitForExit()
+            Return tool.ExitCode
+        End Using
+    End Function
+
+    Private Function Quote(argument As String) As String
+        Return """" & argument.Replace("""", "\""") & """"
+    End Function
+
+#If TOOL = "ffmpeg" Then
+    Private Const RealTool As String = "ffmpeg"
+
+    ''' <summary>
+    ''' The options only the bundled broadcast converter knew: -target xdcamhd422 (50 Mb/s
+    ''' 4:2:2 MPEG-2 in MXF), -tff (top field first) and ProRes at yuv444p10 (ProRes 4444).
+    ''' </summary>
+    Private Function Translate(args As List(Of String)) As List(Of String)
+        Dim result As New List(Of String)
+        For i As Integer = 0 To args.Count - 1
+            Dim arg As String = args(i)
+            If arg = "-target" AndAlso i + 1 < args.Count AndAlso args(i + 1) = "xdcamhd422" Then
+                result.AddRange({"-c:v", "mpeg2video", "-pix_fmt", "yuv422p", "-b:v", "50M", "-minrate", "50M", "-maxrate", "50M", "-bufsize", "17825792", "-g", "12", "-f", "mxf"})
+                i += 1
+            ElseIf arg = "-tff" Then
+                result.AddRange({"-top", "1"})
+            ElseIf arg = "yuv444p10" AndAlso args.Contains("prores") Then
+                result.AddRange({"yuva444p10le", "-profile:v", "4"})
+            ElseIf arg = "prores" AndAlso args.Contains("yuv444p10") Then
+                result.Add("prores_ks")
+            Else
+                result.Add(arg)
+            End If
+        Next
+        Return result
+    End Function
+#Else
+    Private Const RealTool As String = "dcraw"
+
+    Private Function Translate(args As List(Of String)) As List(Of String)
+        Return args
+    End Function
+#End If
+
+End Module
