@@ -33,9 +33,9 @@ Partial Public Class MainWindow
 
     ''' <summary>
     ''' The bundled RAW decoder, written beside the converter by Form1_Load and run by
-    ''' RAWConverter.
+    ''' RAWConverter's workers (Shared, since each thread has its own default form instances).
     ''' </summary>
-    Public _dcraw As String = ""
+    Public Shared _dcraw As String = ""
 
     ''' <summary>
     ''' Puts the video's trim range, times, output file, frame rate and velocity into the detail

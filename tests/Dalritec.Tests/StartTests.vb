@@ -1,0 +1,23 @@
+' Job 1, start: the window opens, the presets are listed, saved settings come back and the
+' bundled tools are written to the tools folder.
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartListsThePresetsAndRestoresTheSavedSession()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        Dim names As String() = [Enum].GetNames(GetType(Dalritec.MainWindow.Preset))
+
+        OnUi(Sub()
+                 Assert.Equal(names, window.CmbCommonPreset.Items.Cast(Of Object).Select(Function(item) item.ToString()).ToArray())
+                 Assert.Equal(CInt(SavedPreset), window.CmbCommonPreset.SelectedIndex)
+                 Assert.Equal(names(CInt(SavedPreset)), window.LblPreset.Text)
+                 Assert.Equal(SavedWidth, window.Width)
+             End Sub)
+
+        Dim tools As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "temp", "Dalritec")
+        For Each tool In {"dalritec_lib1.exe", "dalritec_lib2.exe", "dalritec_lib3.exe", "dalritec_lib4.exe"}
+            Assert.True(File.Exists(Path.Combine(tools, tool)), tool)
+        Next
+    End Sub
+
+End Class
