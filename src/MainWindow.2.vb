@@ -570,6 +570,7 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub DataGridView1_RowsRemoved(sender As Object, e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView1.RowsRemoved
+        If e.RowCount = 0 Then Exit Sub ' Mono raises this for Rows.Clear() of an empty grid too.
 
         Videos.RemoveAt(e.RowIndex)
 

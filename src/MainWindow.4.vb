@@ -93,7 +93,8 @@ Partial Public Class MainWindow
     ''' loads it into Pic. WaitForExit blocks the caller until the file is written.
     ''' </summary>
     Public Sub ShowThumbnail(ByVal Position As String, ByVal Pic As PictureBox)
-        Dim thumbnailFile As String = myLocalAppDataFolder & "\temp\DalritecThumbnailPos.jpg"
+        ' Combined rather than written with "\", since the picture is read without the path mapping.
+        Dim thumbnailFile As String = Path.Combine(myLocalAppDataFolder, "temp", "DalritecThumbnailPos.jpg")
         Dim converter As New ProcessStartInfo() With {.FileName = _ffmpeg}
         converter.Arguments = "  -ss " & Position & " -i """ & Videos(DataGridView1.CurrentRow.Index).File & """ -f mjpeg -t 1 -r 1 -y -s 320x240 """ & thumbnailFile & """"
         converter.UseShellExecute = False
@@ -104,7 +105,11 @@ Partial Public Class MainWindow
         p.WaitForExit()
         p.Close()
 
-        Pic.Load(thumbnailFile)
+        ' At or past the last frame the converter writes no picture, and the thumbnail stays.
+        Try
+            Pic.Load(thumbnailFile)
+        Catch ex As Exception
+        End Try
     End Sub
 
     ''' <summary>

@@ -648,6 +648,51 @@ Partial Public Class RAWConverter
         Me.cmbInterpolation.Size = New System.Drawing.Size(179, 21)
         Me.cmbInterpolation.TabIndex = 140
         '
+        'TB_rgb_g2
+        '
+        Me.TB_rgb_g2.LargeChange = 1
+        Me.TB_rgb_g2.Location = New System.Drawing.Point(3, 135)
+        Me.TB_rgb_g2.Maximum = 500
+        Me.TB_rgb_g2.Minimum = 100
+        Me.TB_rgb_g2.Name = "TB_rgb_g2"
+        Me.TB_rgb_g2.Size = New System.Drawing.Size(107, 45)
+        Me.TB_rgb_g2.TabIndex = 144
+        Me.TB_rgb_g2.Value = 100
+        Me.TB_rgb_g2.Visible = False
+        '
+        'TB_rgb_b
+        '
+        Me.TB_rgb_b.LargeChange = 1
+        Me.TB_rgb_b.Location = New System.Drawing.Point(3, 103)
+        Me.TB_rgb_b.Maximum = 500
+        Me.TB_rgb_b.Minimum = 100
+        Me.TB_rgb_b.Name = "TB_rgb_b"
+        Me.TB_rgb_b.Size = New System.Drawing.Size(107, 45)
+        Me.TB_rgb_b.TabIndex = 143
+        Me.TB_rgb_b.Value = 100
+        '
+        'TB_rgb_g
+        '
+        Me.TB_rgb_g.LargeChange = 1
+        Me.TB_rgb_g.Location = New System.Drawing.Point(3, 71)
+        Me.TB_rgb_g.Maximum = 500
+        Me.TB_rgb_g.Minimum = 100
+        Me.TB_rgb_g.Name = "TB_rgb_g"
+        Me.TB_rgb_g.Size = New System.Drawing.Size(107, 45)
+        Me.TB_rgb_g.TabIndex = 142
+        Me.TB_rgb_g.Value = 100
+        '
+        'TB_rgb_r
+        '
+        Me.TB_rgb_r.LargeChange = 1
+        Me.TB_rgb_r.Location = New System.Drawing.Point(3, 39)
+        Me.TB_rgb_r.Maximum = 500
+        Me.TB_rgb_r.Minimum = 100
+        Me.TB_rgb_r.Name = "TB_rgb_r"
+        Me.TB_rgb_r.Size = New System.Drawing.Size(107, 45)
+        Me.TB_rgb_r.TabIndex = 141
+        Me.TB_rgb_r.Value = 100
+        '
         'UD_rgb_g2
         '
         Me.UD_rgb_g2.DecimalPlaces = 3
@@ -738,51 +783,6 @@ Partial Public Class RAWConverter
         Me.PictureBox1.TabIndex = 145
         Me.PictureBox1.TabStop = False
         '
-        'TB_rgb_g2
-        '
-        Me.TB_rgb_g2.LargeChange = 1
-        Me.TB_rgb_g2.Location = New System.Drawing.Point(3, 135)
-        Me.TB_rgb_g2.Maximum = 500
-        Me.TB_rgb_g2.Minimum = 100
-        Me.TB_rgb_g2.Name = "TB_rgb_g2"
-        Me.TB_rgb_g2.Size = New System.Drawing.Size(107, 45)
-        Me.TB_rgb_g2.TabIndex = 144
-        Me.TB_rgb_g2.Value = 100
-        Me.TB_rgb_g2.Visible = False
-        '
-        'TB_rgb_b
-        '
-        Me.TB_rgb_b.LargeChange = 1
-        Me.TB_rgb_b.Location = New System.Drawing.Point(3, 103)
-        Me.TB_rgb_b.Maximum = 500
-        Me.TB_rgb_b.Minimum = 100
-        Me.TB_rgb_b.Name = "TB_rgb_b"
-        Me.TB_rgb_b.Size = New System.Drawing.Size(107, 45)
-        Me.TB_rgb_b.TabIndex = 143
-        Me.TB_rgb_b.Value = 100
-        '
-        'TB_rgb_g
-        '
-        Me.TB_rgb_g.LargeChange = 1
-        Me.TB_rgb_g.Location = New System.Drawing.Point(3, 71)
-        Me.TB_rgb_g.Maximum = 500
-        Me.TB_rgb_g.Minimum = 100
-        Me.TB_rgb_g.Name = "TB_rgb_g"
-        Me.TB_rgb_g.Size = New System.Drawing.Size(107, 45)
-        Me.TB_rgb_g.TabIndex = 142
-        Me.TB_rgb_g.Value = 100
-        '
-        'TB_rgb_r
-        '
-        Me.TB_rgb_r.LargeChange = 1
-        Me.TB_rgb_r.Location = New System.Drawing.Point(3, 39)
-        Me.TB_rgb_r.Maximum = 500
-        Me.TB_rgb_r.Minimum = 100
-        Me.TB_rgb_r.Name = "TB_rgb_r"
-        Me.TB_rgb_r.Size = New System.Drawing.Size(107, 45)
-        Me.TB_rgb_r.TabIndex = 141
-        Me.TB_rgb_r.Value = 100
-        '
         'cmbWB
         '
         Me.cmbWB.FormattingEnabled = True
@@ -861,17 +861,6 @@ Partial Public Class RAWConverter
         Me.Label11.TabIndex = 159
         Me.Label11.Text = "Brightness"
         '
-        'ud_b
-        '
-        Me.ud_b.DecimalPlaces = 2
-        Me.ud_b.Increment = New Decimal(New Integer() {10, 0, 0, 196608})
-        Me.ud_b.Location = New System.Drawing.Point(153, 101)
-        Me.ud_b.Maximum = New Decimal(New Integer() {5, 0, 0, 0})
-        Me.ud_b.Name = "ud_b"
-        Me.ud_b.Size = New System.Drawing.Size(52, 20)
-        Me.ud_b.TabIndex = 158
-        Me.ud_b.Value = New Decimal(New Integer() {5, 0, 0, 0})
-        '
         'tb_b
         '
         Me.tb_b.LargeChange = 1
@@ -882,6 +871,17 @@ Partial Public Class RAWConverter
         Me.tb_b.Size = New System.Drawing.Size(134, 45)
         Me.tb_b.TabIndex = 157
         Me.tb_b.Value = 5
+        '
+        'ud_b
+        '
+        Me.ud_b.DecimalPlaces = 2
+        Me.ud_b.Increment = New Decimal(New Integer() {10, 0, 0, 196608})
+        Me.ud_b.Location = New System.Drawing.Point(153, 101)
+        Me.ud_b.Maximum = New Decimal(New Integer() {5, 0, 0, 0})
+        Me.ud_b.Name = "ud_b"
+        Me.ud_b.Size = New System.Drawing.Size(52, 20)
+        Me.ud_b.TabIndex = 158
+        Me.ud_b.Value = New Decimal(New Integer() {5, 0, 0, 0})
         '
         'chk_S
         '

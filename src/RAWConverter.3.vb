@@ -352,6 +352,7 @@ Partial Public Class RAWConverter
     ''' resets to True.
     ''' </summary>
     Private Sub DataGridView1_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView1.RowsRemoved
+        If e.RowCount = 0 Then Exit Sub ' Mono raises this for Rows.Clear() of an empty grid too.
         If CanRemoveItems Then
             Video.RAWFiles.RemoveAt(e.RowIndex)
         Else

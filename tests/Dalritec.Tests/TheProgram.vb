@@ -45,7 +45,12 @@ Public Module TheProgram
         Do
             Dim item As Action = Nothing
             If work.TryTake(item, 10) Then item()
-            Application.DoEvents()
+            Try
+                Application.DoEvents()
+            Catch ex As Exception
+                ' As the program's own message loop would, report it and go on.
+                Console.Error.WriteLine(ex)
+            End Try
         Loop
     End Sub
 
@@ -78,10 +83,17 @@ Public Module TheProgram
     Public Const SavedPreset As String = "13"
     Public Const SavedWidth As Integer = 1100
 
-    ''' <summary>Removes every row the tests added, so each test starts with an empty grid.</summary>
+    ''' <summary>
+    ''' Removes every row the tests added, one at a time as a user deletes them, so each test
+    ''' starts with an empty grid.
+    ''' </summary>
     Public Sub ClearRows()
         Dim window As Dalritec.MainWindow = Main()
-        OnUi(Sub() window.DataGridView1.Rows.Clear())
+        OnUi(Sub()
+                 For i As Integer = window.DataGridView1.Rows.Count - 1 To 0 Step -1
+                     window.DataGridView1.Rows.RemoveAt(i)
+                 Next
+             End Sub)
     End Sub
 
     ''' <summary>Makes a test clip with Debian's ffmpeg; returns its path.</summary>

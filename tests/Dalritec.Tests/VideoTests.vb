@@ -1,0 +1,70 @@
+' Jobs 2, 7 and 9 through the bundled converter's stand-in: adding a video file, its start
+' thumbnail, and encoding a trimmed clip to several output presets.
+Public Class VideoTests
+
+    Private Shared ReadOnly Clip As String = MakeMedia("clip.mp4", "-f lavfi -i testsrc=duration=4:size=320x240:rate=25 -c:v libx264 -pix_fmt yuv420p")
+
+    <Fact>
+    Public Sub AddingAVideoGivesARowWithItsDetails()
+        ClearRows()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        OnUi(Sub()
+                 window.AddVideoRowWithInfo(Clip)
+                 Dim row As DataGridViewRow = window.DataGridView1.Rows(0)
+                 Assert.Equal(1, window.DataGridView1.Rows.Count)
+                 Assert.Equal("00:00:04", row.Cells("cDuration").Value)
+                 Assert.Equal("25", CStr(row.Cells("cFramerate").Value))
+                 Assert.StartsWith("320x240", CStr(row.Cells("cResolution").Value))
+                 Assert.Equal(Clip.Replace(".mp4", "_H264_BASE.mp4"), window.Videos(0).EncodedFile)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AFileTheConverterCannotReadAddsNoRow()
+        ClearRows()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        Dim broken As String = Path.Combine(Path.GetDirectoryName(Clip), "broken.mp4")
+        File.WriteAllText(broken, "not a video")
+        OnUi(Sub() window.AddVideoRowWithInfo(broken))
+        Assert.Equal(0, OnUi(Function() window.DataGridView1.Rows.Count + window.Videos.Count))
+    End Sub
+
+    <Fact>
+    Public Sub MovingTheStartShowsItsThumbnail()
+        ClearRows()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        OnUi(Sub()
+                 window.ThumbnailStart.Image = Nothing
+                 window.AddVideoRowWithInfo(Clip)
+                 window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells(1)
+                 window.FrameStart.Value = 25
+             End Sub)
+        Assert.True(WaitFor(Function() window.ThumbnailStart.Image IsNot Nothing, 30))
+        Assert.Equal(New Drawing.Size(320, 240), OnUi(Function() window.ThumbnailStart.Image.Size))
+    End Sub
+
+    <Fact>
+    Public Sub EncodingATrimmedClipWritesEachOutputPreset()
+        ClearRows()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        Dim outputs As String() = {Clip.Replace(".mp4", "_H264_BASE.mp4"), Clip.Replace(".mp4", "_DALRITEC_RAW_VIDEO.avi")}
+        For Each output In outputs
+            File.Delete(output)
+        Next
+        OnUi(Sub()
+                 window.AddVideoRowWithInfo(Clip)
+                 window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells(1)
+                 ' Frames 25 to 75 of 25 fps: seconds 1 to 3.
+                 window.Videos(0).EncodingStartAt = 25
+                 window.Videos(0).EncodingEndAt = 75
+                 window.DataGridView1.Rows(0).Cells("cOutputs").Value = " H264_BASE; RAW_VIDEO"
+                 window.BtnEncode.PerformClick()
+             End Sub)
+
+        Assert.True(WaitFor(Function() window.Videos(0).EncodingFinished AndAlso CStr(window.DataGridView1.Item(10, 0).Value) = "PLAY"))
+        For Each output In outputs
+            Assert.InRange(DurationOf(output), 1.9, 2.1)
+        Next
+    End Sub
+
+End Class
