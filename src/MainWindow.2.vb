@@ -177,20 +177,20 @@ Partial Public Class MainWindow
         End Get
     End Property
 
-    Private Sub MenuStrip1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub MenuStrip1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles MenuStrip1.MouseDown
         MoveMouseDown = True
         MoveX = e.X
         MoveY = e.Y
     End Sub
 
-    Private Sub MenuStrip1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub MenuStrip1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles MenuStrip1.MouseMove
         If MoveMouseDown Then
             Left += e.X - MoveX
             Top += e.Y - MoveY
         End If
     End Sub
 
-    Private Sub MenuStrip1_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub MenuStrip1_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles MenuStrip1.MouseUp
         MoveMouseDown = False
     End Sub
 
@@ -287,11 +287,11 @@ Partial Public Class MainWindow
         pnlPreview2.Width = (Me.Width / 2) - 40
     End Sub
 
-    Private Sub picBar_DoubleClick(sender As Object, e As System.EventArgs)
+    Private Sub picBar_DoubleClick(sender As Object, e As System.EventArgs) Handles picBar.DoubleClick
         tbMaximize_Click(Me, Nothing)
     End Sub
 
-    Private Sub picBar_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub picBar_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picBar.MouseDown
         tiForm.Start()
         SyncForm()
         MoveMouseDown = True
@@ -299,18 +299,18 @@ Partial Public Class MainWindow
         MoveY = e.Y
     End Sub
 
-    Private Sub picBar_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub picBar_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picBar.MouseMove
         xx = Left + (e.X - MoveX)
         yy = Top + (e.Y - MoveY)
     End Sub
 
-    Private Sub picBar_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub picBar_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picBar.MouseUp
         tiForm.Stop()
         SyncForm()
         MoveMouseDown = False
     End Sub
 
-    Private Sub tiForm_Tick(sender As Object, e As System.EventArgs)
+    Private Sub tiForm_Tick(sender As Object, e As System.EventArgs) Handles tiForm.Tick
         Left = xx
         Top = yy
     End Sub
@@ -352,7 +352,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub AddDirectoryToolStripMenuItem_Click(sender As Object, e As System.EventArgs)
+    Private Sub AddDirectoryToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles AddDirectoryToolStripMenuItem.Click
 
         Dim folderD As New FolderBrowserDialog
         folderD.RootFolder = Environment.SpecialFolder.MyComputer
@@ -392,7 +392,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         MsgBox("v. " & My.Settings.Version & vbCrLf & "Copyright (C) 2012 - " & Now.Year & " Elravex. All Rights Reserved. " & vbCrLf & vbCrLf &
                "This is a software developed for the purpose of convert - transcode videos to several formats specialized in the film industry. " & vbCrLf & vbCrLf &
                "This software uses custom developed libraries, and third party ones, from v1.8 including ffmpeg under the terms of the GNU LGPL with source code at http://www.ffmpeg.org. Custom libraries are owned & licensed by Elravex.   " & vbCrLf & vbCrLf &
@@ -400,13 +400,14 @@ Partial Public Class MainWindow
                "If you like the BLUEHILL music, contact him at: music@bluehill.example" & vbCrLf)
     End Sub
 
-    Private Sub AddSecuenceOfImagesToolStripMenuItem_Click(sender As Object, e As System.EventArgs)
+    Private Sub AddSecuenceOfImagesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles AddSecuenceOfImagesToolStripMenuItem.Click
+        RAWConverter.MainWindowVideoIndex = -1 ' a new sequence becomes a new row
         RAWConverter.Show()
         RAWConverter.Clear()
         RAWConverter.NewSequence()
     End Sub
 
-    Private Sub MnuRegister_Click(sender As Object, e As System.EventArgs)
+    Private Sub MnuRegister_Click(sender As Object, e As System.EventArgs) Handles MnuRegister.Click
         If Not My.Settings.VersionPremiumIsValid Then
             Register.Show()
         End If
@@ -633,7 +634,7 @@ Partial Public Class MainWindow
 
                             For iii As Integer = 0 To CmbResolutions.CheckBoxItems.Count() - 1
 
-                                If Resolution.getResolutionFromStr(CmbResolutions.Items.ToString()).ToString.ToLower.Equals(Videos(DataGridView1.CurrentRow.Index).OutputResolutions(iii)) Then
+                                If Resolution.getResolutionFromStr(CmbResolutions.Items(iii).ToString()).ToString.ToLower.Equals(Videos(DataGridView1.CurrentRow.Index).OutputResolutions(ii).f) Then
                                     CmbResolutions.CheckBoxItems(iii).Checked = True
                                 End If
 

@@ -308,4 +308,118 @@ Partial Public Class MainWindow
         Return True
     End Function
 
+    Private Sub BtnSetOutputFile_Click(sender As Object, e As EventArgs) Handles BtnSetOutputFile.Click
+        Dim video As Video = Videos(DataGridView1.CurrentRow.Index)
+        SaveFileDialog1.FileName = Path.GetFileName(video.EncodedFile)
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            video.EncodedFile = SaveFileDialog1.FileName
+            TxtDestinationFile.Text = SaveFileDialog1.FileName
+            ' Flagged so a later preset change keeps this path instead of the default one.
+            video.EncodedFileManualSpecified = True
+        End If
+    End Sub
+
+    Private Sub FPS_ValueChanged(sender As Object, e As EventArgs) Handles FPS.ValueChanged
+        If Videos.Count > 0 Then Videos(DataGridView1.CurrentRow.Index).EncodingFramerate = Convert.ToDouble(FPS.Value)
+    End Sub
+
+    Private Sub Velocity_ValueChanged(sender As Object, e As EventArgs) Handles Velocity.ValueChanged
+        If Videos.Count > 0 Then Videos(DataGridView1.CurrentRow.Index).EncodingVelocity = Convert.ToInt32(Velocity.Value)
+    End Sub
+
+    Private Sub ResizeA_Click(sender As Object, e As EventArgs) Handles ResizeA.Click
+        ResizePictureBox(ThumbnailStart, {ResizeA1, ResizeA2, ResizeA3})
+    End Sub
+
+    Private Sub ResizeB_Click(sender As Object, e As EventArgs) Handles ResizeB.Click
+        ResizePictureBox(ThumbnailEnd, {ResizeB1, ResizeB2, ResizeB3})
+    End Sub
+
+    ''' <summary>
+    ''' Cycles Zoom, Normal, CenterImage and back to Zoom; the black one of the three marks shows
+    ''' the current mode.
+    ''' </summary>
+    Public Sub ResizePictureBox(ByVal Pic As PictureBox, ByVal marks As PictureBox())
+        Dim modes() As PictureBoxSizeMode = {PictureBoxSizeMode.Zoom, PictureBoxSizeMode.Normal, PictureBoxSizeMode.CenterImage}
+        Dim mode As Integer = (Array.IndexOf(modes, Pic.SizeMode) + 1) Mod modes.Length
+        Pic.SizeMode = modes(mode)
+        For i As Integer = 0 To marks.Length - 1
+            marks(i).BackColor = If(i = mode, Color.Black, Color.Gray)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The chosen preset goes to every row: its cOutputs cell, the video's Preset and, unless
+    ''' the user set one, its default output file. As_Original keeps the source frame rate.
+    ''' </summary>
+    Private Sub CmbCommonPreset_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbCommonPreset.SelectedIndexChanged
+        For i As Integer = 0 To DataGridView1.Rows.Count - 1
+            DataGridView1.Rows(i).Cells("cOutputs").Value = CmbCommonPreset.SelectedItem.ToString
+            Videos(i).Preset = CmbCommonPreset.SelectedIndex
+            If Not Videos(i).EncodedFileManualSpecified Then SetDefaultDestinationFile(Videos(i))
+        Next
+        If Videos.Count > 0 Then TxtDestinationFile.Text = Videos(DataGridView1.CurrentRow.Index).EncodedFile
+
+        LblPreset.Text = CmbCommonPreset.SelectedItem.ToString
+        If CmbCommonPreset.SelectedIndex = Preset.As_Original Then
+            If Videos.Count > 0 Then FPS.Value = CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)
+            FPS.Enabled = False
+        Else
+            FPS.Enabled = True
+            If Videos.Count > 0 Then FPS.Value = CInt(Videos(DataGridView1.CurrentRow.Index).EncodingFramerate)
+        End If
+    End Sub
+
+    Private Sub btnClearAllRowsPresets_Click(sender As Object, e As EventArgs) Handles btnClearAllRowsPresets.Click
+        For Each row As DataGridViewRow In DataGridView1.Rows
+            row.Cells("cOutputs").Value = ""
+        Next
+    End Sub
+
+    Private Sub ChkMatrixToAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkMatrixToAll.CheckedChanged
+        If ChkMatrixToAll.Checked Then
+            For Each video As Video In Videos
+                video.ColormatrixIndex = cmbColormatrix.SelectedIndex
+            Next
+        End If
+    End Sub
+
+    Private Sub ChkMatrixToDefault_CheckedChanged(sender As Object, e As EventArgs) Handles ChkMatrixToDefault.CheckedChanged
+        If ChkMatrixToDefault.Checked Then
+            My.Settings.ColormatrixConversion = cmbColormatrix.SelectedIndex
+            My.Settings.Save()
+        End If
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
+        CmbResolutions.Enabled = CheckBox1.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The checked output resolutions become the selected video's, which DataGridView1_SelectionChanged
+    ''' checks again when the row is selected.
+    ''' </summary>
+    Private Sub CmbResolutions_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbResolutions.SelectedIndexChanged
+        If Videos.Count = 0 Then Exit Sub
+        Dim chosen As New Resolutions
+        For i As Integer = 0 To CmbResolutions.CheckBoxItems.Count - 1
+            If CmbResolutions.CheckBoxItems(i).Checked Then
+                chosen.Add(New Resolution(Nothing) With {.f = Resolution.getResolutionFromStr(CmbResolutions.Items(i).ToString()).ToLower})
+            End If
+        Next
+        Videos(DataGridView1.CurrentRow.Index).OutputResolutions = chosen
+    End Sub
+
+    ''' <summary>
+    ''' Opens the selected row's image sequence in RAWConverter, whose Encode button writes it back
+    ''' to this row.
+    ''' </summary>
+    Private Sub LblRaw_Click(sender As Object, e As EventArgs) Handles LblRaw.Click
+        RAWConverter.MainWindowVideoIndex = DataGridView1.CurrentRow.Index
+        RAWConverter.Show()
+        ' GridBorra empties the grid and leaves the sequence's files in place.
+        RAWConverter.GridBorra()
+        RAWConverter.LoadSequence(Videos(DataGridView1.CurrentRow.Index))
+    End Sub
+
 End Class

@@ -115,21 +115,21 @@ Partial Public Class RAWConverter
         Form1_Resize(sender, e)
     End Sub
 
-    Private Sub DataGridView1_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs)
+    Private Sub DataGridView1_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles DataGridView1.ColumnWidthChanged
         Refresh()
     End Sub
 
-    Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataGridView1.MouseDown
         IsMouseOnGrid = True
     End Sub
 
-    Private Sub DataGridView1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub DataGridView1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataGridView1.MouseMove
         If IsMouseOnGrid Then
             Refresh()
         End If
     End Sub
 
-    Private Sub DataGridView1_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub DataGridView1_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataGridView1.MouseUp
         IsMouseOnGrid = False
     End Sub
 
@@ -272,13 +272,13 @@ Partial Public Class RAWConverter
     End Sub
 
 
-    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
         If DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex).Name = "cOutput" Then
             Dim comboBox As ComboBox = CType(e.Control, ComboBox)
         End If
     End Sub
 
-    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         If DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex).Name = "cCancel" Then
             ' Cancel is only requested for a file that is encoding. The worker is expected to poll
             ' RequestedCancel.
@@ -287,7 +287,7 @@ Partial Public Class RAWConverter
         DataGridView1.Rows(DataGridView1.CurrentRow.Index).Selected = True
     End Sub
 
-    Private Sub DataGridView1_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub DataGridView1_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView1.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
         Else
@@ -295,7 +295,7 @@ Partial Public Class RAWConverter
         End If
     End Sub
 
-    Private Sub DataGridView1_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub DataGridView1_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView1.DragDrop
         Dim fileList As String() = e.Data.GetData(DataFormats.FileDrop)
 
         Dim finalList As New ArrayList
@@ -364,7 +364,7 @@ Partial Public Class RAWConverter
         End If
     End Sub
 
-    Private Sub DataGridView1_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataGridView1_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.SelectionChanged
         If Video.RAWFiles.Count > 0 Then
             ' CurrentRow indexes Video.RAWFiles directly, which relies on the row and list order
             ' matching.

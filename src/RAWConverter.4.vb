@@ -547,7 +547,7 @@ Partial Public Class RAWConverter
         tiPreview.Enabled = True
     End Sub
 
-    Private Sub chk_S_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_S_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_S.CheckedChanged
         tiPreview.Enabled = False
         tiPreview.Enabled = True
     End Sub

@@ -92,12 +92,15 @@ End Class
 
 Public Class Resolutions
     Implements ICollection(Of Resolution)
-    Public Sub Add(ByVal item As Resolution) Implements System.Collections.Generic.ICollection(Of Resolution).Add
 
+    Private lResolutions As New List(Of Resolution)
+
+    Public Sub Add(ByVal item As Resolution) Implements System.Collections.Generic.ICollection(Of Resolution).Add
+        lResolutions.Add(item)
     End Sub
 
     Public Sub Clear() Implements System.Collections.Generic.ICollection(Of Resolution).Clear
-
+        lResolutions.Clear()
     End Sub
 
     Public Function Contains(ByVal item As Resolution) As Boolean Implements System.Collections.Generic.ICollection(Of Resolution).Contains
@@ -110,7 +113,7 @@ Public Class Resolutions
 
     Public ReadOnly Property Count As Integer Implements System.Collections.Generic.ICollection(Of Resolution).Count
         Get
-
+            Return lResolutions.Count
         End Get
     End Property
 
@@ -125,10 +128,10 @@ Public Class Resolutions
     End Function
 
     Public Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of Resolution) Implements System.Collections.Generic.IEnumerable(Of Resolution).GetEnumerator
-
+        Return lResolutions.GetEnumerator()
     End Function
 
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-
+        Return lResolutions.GetEnumerator()
     End Function
 End Class

@@ -58,11 +58,17 @@ Namespace PresentationControls
             Text = String.Join("; ", names)
         End Sub
 
+        ''' <summary>
+        ''' Picking an item toggles its check. Listeners of SelectionChangeCommitted see the picked
+        ''' index; SelectedIndexChanged is raised again once the check has changed.
+        ''' </summary>
         Protected Overrides Sub OnSelectionChangeCommitted(e As EventArgs)
+            Dim picked As Integer = SelectedIndex
             MyBase.OnSelectionChangeCommitted(e)
-            If SelectedIndex >= 0 Then
-                Dim item As CheckBoxComboBoxItem = CheckBoxItems(SelectedIndex)
+            If picked >= 0 Then
+                Dim item As CheckBoxComboBoxItem = CheckBoxItems(picked)
                 item.Checked = Not item.Checked
+                MyBase.OnSelectedIndexChanged(EventArgs.Empty)
             End If
         End Sub
 
