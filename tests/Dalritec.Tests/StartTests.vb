@@ -9,9 +9,7 @@ Public Class StartTests
 
         OnUi(Sub()
                  Assert.Equal(names, window.CmbCommonPreset.Items.Cast(Of Object).Select(Function(item) item.ToString()).ToArray())
-                 Assert.Equal(CInt(SavedPreset), window.CmbCommonPreset.SelectedIndex)
-                 Assert.Equal(names(CInt(SavedPreset)), window.LblPreset.Text)
-                 Assert.Equal(SavedWidth, window.Width)
+                 Assert.Equal((CInt(SavedPreset), names(CInt(SavedPreset)), SavedWidth), StartedWith)
              End Sub)
 
         Dim tools As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "temp", "Dalritec")

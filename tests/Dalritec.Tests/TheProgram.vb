@@ -75,12 +75,18 @@ Public Module TheProgram
                             Global.Dalritec.My.MySettings.Default.LastPreset1 = SavedPreset
                             Global.Dalritec.My.MySettings.Default.LastFormWidth = SavedWidth
                             window.Show()
+                            StartedWith = (window.CmbCommonPreset.SelectedIndex, window.LblPreset.Text, window.Width)
                         End If
                         Return window
                     End Function)
     End Function
 
+    ''' <summary>A 4 second, 25 fps, 320x240 clip.</summary>
+    Public ReadOnly Clip As String = MakeMedia("clip.mp4", "-f lavfi -i testsrc=duration=4:size=320x240:rate=25 -c:v libx264 -pix_fmt yuv420p")
+
     Public Const SavedPreset As String = "13"
+    ''' <summary>The common preset, its label and the window's width right after the start.</summary>
+    Public StartedWith As (Preset As Integer, Label As String, Width As Integer)
     Public Const SavedWidth As Integer = 1100
 
     ''' <summary>
@@ -124,5 +130,24 @@ Public Module TheProgram
             Return Double.Parse(text.Trim(), Globalization.CultureInfo.InvariantCulture)
         End Using
     End Function
+
+    ''' <summary>
+    ''' Raises a control's event the way the user's action does, through its protected On method
+    ''' (for example "OnClick").
+    ''' </summary>
+    Public Sub UserDoes(control As Control, onMethod As String, args As EventArgs)
+        Dim method = control.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {args.GetType()}, Nothing)
+        If method Is Nothing Then method = control.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+        method.Invoke(control, {args})
+    End Sub
+
+    ''' <summary>Adds the clip to the main window as the only row, selected.</summary>
+    Public Sub AddOnlyRow(window As Dalritec.MainWindow, file As String)
+        ClearRows()
+        OnUi(Sub()
+                 window.AddVideoRowWithInfo(file)
+                 window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells(1)
+             End Sub)
+    End Sub
 
 End Module

@@ -2,13 +2,12 @@
 ' thumbnail, and encoding a trimmed clip to several output presets.
 Public Class VideoTests
 
-    Private Shared ReadOnly Clip As String = MakeMedia("clip.mp4", "-f lavfi -i testsrc=duration=4:size=320x240:rate=25 -c:v libx264 -pix_fmt yuv420p")
-
     <Fact>
     Public Sub AddingAVideoGivesARowWithItsDetails()
         ClearRows()
         Dim window As Dalritec.MainWindow = TheProgram.Main()
         OnUi(Sub()
+                 window.CmbCommonPreset.SelectedIndex = Dalritec.MainWindow.Preset.H264_BASE
                  window.AddVideoRowWithInfo(Clip)
                  Dim row As DataGridViewRow = window.DataGridView1.Rows(0)
                  Assert.Equal(1, window.DataGridView1.Rows.Count)

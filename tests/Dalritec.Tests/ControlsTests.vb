@@ -1,0 +1,97 @@
+' Jobs 5 to 8 and 12: the main window's controls for presets, frame rate, velocity, thumbnails,
+' colour matrix, output resolutions and image sequences, used as the user uses them.
+Public Class ControlsTests
+
+    <Fact>
+    Public Sub CommonPresetGoesToEveryRowAndClearEmptiesThem()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        AddOnlyRow(window, Clip)
+        OnUi(Sub()
+                 window.AddVideoRowWithInfo(Clip)
+                 window.Videos(1).EncodedFileManualSpecified = True
+                 window.Videos(1).EncodedFile = "/tmp/mine.mp4"
+                 window.CmbCommonPreset.SelectedIndex = Dalritec.MainWindow.Preset.H264_HQ
+                 For Each row As DataGridViewRow In window.DataGridView1.Rows
+                     Assert.Equal("H264_HQ", row.Cells("cOutputs").Value)
+                 Next
+                 Assert.Equal(Clip.Replace(".mp4", "_H264_HQ.mp4"), window.Videos(0).EncodedFile)
+                 Assert.Equal("/tmp/mine.mp4", window.Videos(1).EncodedFile)
+                 Assert.Equal("H264_HQ", window.LblPreset.Text)
+                 Assert.True(window.FPS.Enabled)
+
+                 window.CmbCommonPreset.SelectedIndex = Dalritec.MainWindow.Preset.As_Original
+                 Assert.False(window.FPS.Enabled)
+
+                 window.btnClearAllRowsPresets.PerformClick()
+                 Assert.All(window.DataGridView1.Rows.Cast(Of DataGridViewRow), Sub(row) Assert.Equal("", row.Cells("cOutputs").Value))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FrameRateAndVelocityGoToTheSelectedVideo()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        AddOnlyRow(window, Clip)
+        OnUi(Sub()
+                 window.CmbCommonPreset.SelectedIndex = Dalritec.MainWindow.Preset.H264_BASE
+                 window.FPS.Value = 30
+                 window.Velocity.Value = 150
+                 Assert.Equal(30.0, window.Videos(0).EncodingFramerate)
+                 Assert.Equal(150, window.Videos(0).EncodingVelocity)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ResizeCyclesTheThumbnailSizeModeAndItsMarks()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        OnUi(Sub()
+                 window.ThumbnailEnd.SizeMode = PictureBoxSizeMode.Zoom
+                 Dim expected() As PictureBoxSizeMode = {PictureBoxSizeMode.Normal, PictureBoxSizeMode.CenterImage, PictureBoxSizeMode.Zoom}
+                 Dim marks() As PictureBox = {window.ResizeB2, window.ResizeB3, window.ResizeB1}
+                 For i As Integer = 0 To 2
+                     UserDoes(window.ResizeB, "OnClick", EventArgs.Empty)
+                     Assert.Equal(expected(i), window.ThumbnailEnd.SizeMode)
+                     Assert.Equal(Drawing.Color.Black, marks(i).BackColor)
+                 Next
+                 Assert.Equal(Drawing.Color.Gray, window.ResizeB2.BackColor)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ColourMatrixGoesToAllVideosAndBecomesTheDefault()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        AddOnlyRow(window, Clip)
+        OnUi(Sub()
+                 window.AddVideoRowWithInfo(Clip)
+                 window.cmbColormatrix.SelectedIndex = 2
+                 window.ChkMatrixToAll.Checked = True
+                 window.ChkMatrixToDefault.Checked = True
+                 Assert.All(window.Videos, Sub(video) Assert.Equal(2, video.ColormatrixIndex))
+                 Assert.Equal(2, Global.Dalritec.My.MySettings.Default.ColormatrixConversion)
+                 window.ChkMatrixToAll.Checked = False
+                 window.ChkMatrixToDefault.Checked = False
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CheckedOutputResolutionsComeBackWhenTheRowIsSelectedAgain()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        AddOnlyRow(window, Clip)
+        OnUi(Sub()
+                 window.AddVideoRowWithInfo(Clip)
+                 window.CheckBox1.Checked = True
+                 Assert.True(window.CmbResolutions.Enabled)
+                 ' The user picks "HDTV 720" in the drop-down of the first row's video.
+                 window.CmbResolutions.SelectedIndex = 2
+                 UserDoes(window.CmbResolutions, "OnSelectionChangeCommitted", EventArgs.Empty)
+                 Assert.Equal(1, window.Videos(0).OutputResolutions.Count)
+
+                 window.CmbResolutions.CheckBoxItems(2).Checked = False
+                 window.DataGridView1.CurrentCell = window.DataGridView1.Rows(1).Cells(1)
+                 window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells(1)
+                 Assert.True(window.CmbResolutions.CheckBoxItems(2).Checked)
+                 window.CheckBox1.Checked = False
+                 Assert.False(window.CmbResolutions.Enabled)
+             End Sub)
+    End Sub
+
+End Class
