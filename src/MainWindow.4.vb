@@ -416,10 +416,11 @@ Partial Public Class MainWindow
     ''' </summary>
     Private Sub LblRaw_Click(sender As Object, e As EventArgs) Handles LblRaw.Click
         RAWConverter.MainWindowVideoIndex = DataGridView1.CurrentRow.Index
-        RAWConverter.Show()
-        ' GridBorra empties the grid and leaves the sequence's files in place.
+        ' GridBorra empties the grid and leaves the sequence's files in place. The sequence is
+        ' loaded before the window shows, since its grid's handlers read it.
         RAWConverter.GridBorra()
         RAWConverter.LoadSequence(Videos(DataGridView1.CurrentRow.Index))
+        RAWConverter.Show()
     End Sub
 
 End Class

@@ -4,7 +4,6 @@ Public Class RAWConverterTests
 
     <Fact>
     Public Sub ConvertingARawImageWritesATiffFrame()
-        TheProgram.Main()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "dalritec-tests", "raw")
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
         Directory.CreateDirectory(folder)
@@ -14,11 +13,8 @@ Public Class RAWConverterTests
         Call New Random(7).NextBytes(bytes)
         File.WriteAllBytes(raw, bytes)
 
-        Dim converter As Dalritec.RAWConverter = OnUi(Function() Global.Dalritec.My.MyProject.Forms.RAWConverter)
+        Dim converter As Dalritec.RAWConverter = NewSequence()
         OnUi(Sub()
-                 converter.Show()
-                 converter.Clear()
-                 converter.NewSequence()
                  converter.AddVideoRowWithInfo(raw)
                  Assert.Equal("NO, NEED CONVERSION", converter.DataGridView1.Rows(0).Cells(6).Value)
              End Sub)

@@ -135,7 +135,7 @@ Public Module TheProgram
     ''' Raises a control's event the way the user's action does, through its protected On method
     ''' (for example "OnClick").
     ''' </summary>
-    Public Sub UserDoes(control As Control, onMethod As String, args As EventArgs)
+    Public Sub UserDoes(control As Object, onMethod As String, args As EventArgs)
         Dim method = control.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {args.GetType()}, Nothing)
         If method Is Nothing Then method = control.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
         method.Invoke(control, {args})
@@ -149,5 +149,22 @@ Public Module TheProgram
                  window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells(1)
              End Sub)
     End Sub
+
+    ''' <summary>
+    ''' RAWConverter on a new, empty sequence, as the (disabled) "Add Images RAW Sequence" menu
+    ''' item opens it; the sequence exists before the window shows, since its grid's handlers read
+    ''' it.
+    ''' </summary>
+    Public Function NewSequence() As Dalritec.RAWConverter
+        TheProgram.Main()
+        Return OnUi(Function()
+                        Dim converter As Dalritec.RAWConverter = Global.Dalritec.My.MyProject.Forms.RAWConverter
+                        converter.MainWindowVideoIndex = -1
+                        converter.Clear()
+                        converter.NewSequence()
+                        converter.Show()
+                        Return converter
+                    End Function)
+    End Function
 
 End Module
