@@ -565,7 +565,7 @@ Partial Public Class MainWindow
         CFVideo.RAWFiles = New List(Of RAWFile)
         Dim framesFolder As DirectoryInfo = New DirectoryInfo(myLocalAppDataFolder & "\temp\Dalritec\cf\")
         ' Every file in the cf folder becomes one frame of the sequence.
-        For Each frameFile In framesFolder.GetFiles()
+        For Each frameFile In framesFolder.GetFiles().OrderBy(Function(f) f.Name) ' in name order, as on Windows
             Call AddCFVideoRowWithInfo(frameFile.FullName)
         Next
 

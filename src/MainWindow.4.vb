@@ -134,6 +134,11 @@ Partial Public Class MainWindow
             CurrentVideoEncoding = i
             v.EncodingStart = Now
             v.Encoding = True
+            ' A CineForm AVI is first turned into DPX frames, then encoded from them.
+            If chkCineform.Checked AndAlso Not v.IsRawSequence AndAlso v.Extension.ToLower = ".avi" Then
+                CFpre(v)
+                EncodingToFromCF = False
+            End If
             Dim canceled As Boolean = False
 
             Dim outputs As String = CStr(DataGridView1.Rows(i).Cells("cOutputs").Value) & ""

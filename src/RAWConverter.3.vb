@@ -202,7 +202,7 @@ Partial Public Class RAWConverter
             Dim DirInfo As New DirectoryInfo(Directory)
             ' The pattern list ends with ";", so the split also yields an empty pattern.
             For Each pat As String In OpenFileDialog1.Filter.Split("|")(1).Split(";")
-                For Each FileAux As FileInfo In DirInfo.GetFiles(pat, SearchOption.AllDirectories)
+                For Each FileAux As FileInfo In DirInfo.GetFiles(pat, SearchOption.AllDirectories).OrderBy(Function(f) f.FullName) ' in name order, as on Windows
                     ' GetFiles matches a three-letter extension pattern against longer extensions
                     ' too, so "*.tif" also returns .tiff files and "*.jpg" also returns .jpeg
                     ' files. This exact comparison keeps each file to its own pattern, so it is
@@ -308,7 +308,7 @@ Partial Public Class RAWConverter
                 ' An unreadable dropped folder is skipped without a message, and the other dropped
                 ' items are still added.
                 Try
-                    finalList.AddRange(My.Computer.FileSystem.GetFiles(pathEx, FileIO.SearchOption.SearchAllSubDirectories))
+                    finalList.AddRange(My.Computer.FileSystem.GetFiles(pathEx, FileIO.SearchOption.SearchAllSubDirectories).OrderBy(Function(f) f).ToList()) ' in name order, as on Windows
                 Catch ex As Exception
 
                 End Try

@@ -1,8 +1,9 @@
 ' Stand-in for a program that the application bundles for Windows (the converter, the RAW
-' decoder): it runs the Debian program that does the same job (RealTool, set by the project that
-' builds this file) with the same arguments, the standard streams passed through, and returns
-' its exit code. Windows paths become this system's paths, and where the bundled converter took
-' options of its own, the Debian program gets the options that do the same.
+' decoder, the CineForm-to-DPX converter): it runs the Debian program that does the same job
+' (RealTool, set by the project that builds this file) with the same arguments, the standard
+' streams passed through, and returns its exit code. Windows paths become this system's paths,
+' and where the bundled program took options of its own, the Debian program gets the options
+' that do the same.
 Imports System.Diagnostics
 Imports System.Linq
 
@@ -46,6 +47,16 @@ Module HandOn
             End If
         Next
         Return result
+    End Function
+#ElseIf TOOL = "cfdpx" Then
+    Private Const RealTool As String = "ffmpeg"
+
+    ''' <summary>
+    ''' The CineForm converter's arguments, -t and the cores, the clip, then the DPX frames' file
+    ''' pattern, as ffmpeg's.
+    ''' </summary>
+    Private Function Translate(args As List(Of String)) As List(Of String)
+        Return New List(Of String) From {"-nostdin", "-loglevel", "error", "-y", "-threads", args(0).Substring(2), "-i", args(1), args(2)}
     End Function
 #Else
     Private Const RealTool As String = "dcraw"

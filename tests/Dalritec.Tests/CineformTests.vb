@@ -1,0 +1,26 @@
+' Job 11: with "Source is Cineform AVI" checked, a CineForm clip is turned into DPX frames by the
+' CineForm converter's stand-in (through cf's scripting objects) and encoded from them.
+Public Class CineformTests
+
+    <Fact>
+    Public Sub ACineformClipEncodesThroughDpxFrames()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        Dim clip As String = MakeMedia("cineform.avi", "-f lavfi -i testsrc=duration=2:size=320x240:rate=25 -c:v cfhd -pix_fmt yuv422p10le")
+        AddOnlyRow(window, clip)
+        Dim video As Dalritec.Video = OnUi(Function() window.Videos(0))
+        File.Delete(clip.Replace(".avi", "_H264_BASE.mp4"))
+        OnUi(Sub()
+                 window.chkCineform.Checked = True
+                 window.DataGridView1.Rows(0).Cells("cOutputs").Value = "H264_BASE"
+                 window.BtnEncode.PerformClick()
+             End Sub)
+
+        Assert.True(WaitFor(Function() video.EncodingFinished, 120))
+        OnUi(Sub() window.chkCineform.Checked = False)
+        Assert.True(video.IsRawSequence)
+        Assert.Equal(50, video.RAWFiles.Count)
+        Assert.EndsWith(".dpx", CStr(video.RAWFiles(0).File))
+        Assert.InRange(DurationOf(clip.Replace(".avi", "_H264_BASE.mp4")), 1.95, 2.05)
+    End Sub
+
+End Class
