@@ -28,4 +28,17 @@ Public Class DragTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub DraggingTheTitleBarMovesTheWindowOnTheFormTimer()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        Dim start As Drawing.Point = OnUi(Function() window.Location)
+        OnUi(Sub()
+                 UserDoes(window.picBar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+                 UserDoes(window.picBar, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 40, 30, 0))
+             End Sub)
+        Assert.True(WaitFor(Function() window.Location = New Drawing.Point(start.X + 30, start.Y + 20), 10))
+        OnUi(Sub() UserDoes(window.picBar, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 40, 30, 0)))
+        Assert.False(OnUi(Function() window.tiForm.Enabled))
+    End Sub
+
 End Class
