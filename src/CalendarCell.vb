@@ -10,7 +10,8 @@ Public Class CalendarCell
 
     Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As System.Windows.Forms.DataGridViewCellStyle)
 
-        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        ' The text box cell's own initialization is not called: under Mono it puts its text box in
+        ' place of this cell's editing control.
 
         Dim ctl As CalendarEditingControl = DataGridView.EditingControl
 

@@ -9,7 +9,8 @@ Public Class CheckBoxComboBoxCell
 
     Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As System.Windows.Forms.DataGridViewCellStyle)
 
-        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        ' The text box cell's own initialization is not called: under Mono it puts its text box in
+        ' place of this cell's editing control.
 
         Dim ctl As CheckBoxComboBoxEditingControl = DataGridView.EditingControl
         Dim OutputsSeleccionados As List(Of String) = ctl.OutputsSeleccionados

@@ -122,6 +122,7 @@ Partial Public Class MainWindow
         ' match the Preset values.
         Video.Preset = CmbCommonPreset.SelectedIndex
         SetDefaultDestinationFile(Video)
+        Video.ColormatrixIndex = ColormatrixIndex ' the saved default, read in Form1_Load
 
         Videos.Add(Video)
         EnableEditVideoOptions()

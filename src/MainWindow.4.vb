@@ -93,6 +93,7 @@ Partial Public Class MainWindow
     ''' loads it into Pic. WaitForExit blocks the caller until the file is written.
     ''' </summary>
     Public Sub ShowThumbnail(ByVal Position As String, ByVal Pic As PictureBox)
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub ' the rows were removed meanwhile
         ' Combined rather than written with "\", since the picture is read without the path mapping.
         Dim thumbnailFile As String = Path.Combine(myLocalAppDataFolder, "temp", "DalritecThumbnailPos.jpg")
         Dim converter As New ProcessStartInfo() With {.FileName = _ffmpeg}

@@ -94,4 +94,26 @@ Public Class ControlsTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ARowsOutputsComboAddsThePickedPreset()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        AddOnlyRow(window, Clip)
+        OnUi(Sub()
+                 window.CmbCommonPreset.SelectedIndex = Dalritec.MainWindow.Preset.H264_BASE
+                 window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells("cOutputs")
+                 window.DataGridView1.BeginEdit(True)
+                 Dim combo = DirectCast(window.DataGridView1.EditingControl, PresentationControls.CheckBoxComboBox)
+                 Assert.True(combo.CheckBoxItems(Dalritec.MainWindow.Preset.H264_BASE).Checked)
+                 ' The user picks RAW_VIDEO in the drop-down.
+                 combo.SelectedIndex = Dalritec.MainWindow.Preset.RAW_VIDEO
+                 UserDoes(combo, "OnSelectionChangeCommitted", EventArgs.Empty)
+                 window.DataGridView1.EndEdit()
+
+                 Assert.Equal(Dalritec.MainWindow.Preset.RAW_VIDEO, window.Videos(0).Preset)
+                 Assert.Equal(Clip.Replace(".mp4", "_DALRITEC_RAW_VIDEO.avi"), window.Videos(0).EncodedFile)
+                 Assert.Equal("RAW_VIDEO", window.LblPreset.Text)
+                 Assert.Equal({"H264_BASE", "RAW_VIDEO"}, CStr(window.DataGridView1.Rows(0).Cells("cOutputs").Value).Split(";"c).Select(Function(name) name.Trim()))
+             End Sub)
+    End Sub
+
 End Class

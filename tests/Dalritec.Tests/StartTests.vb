@@ -18,4 +18,19 @@ Public Class StartTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub SavedSettingsComeBackWithTheOthersAtTheirDefaults()
+        TheProgram.Main()
+        OnUi(Sub()
+                 Dim settings = Global.Dalritec.My.MySettings.Default
+                 settings.LastFormHeight = 640
+                 settings.Save()
+                 settings.LastFormHeight = 0
+                 settings.Reload()
+                 Assert.Equal(640, settings.LastFormHeight)
+                 Assert.Equal("False", settings.chkCineform)
+                 Assert.Equal(24.0, settings.RAWDefaultFramerate)
+             End Sub)
+    End Sub
+
 End Class

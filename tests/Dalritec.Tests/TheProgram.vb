@@ -74,6 +74,7 @@ Public Module TheProgram
                         If Not window.Visible Then
                             Global.Dalritec.My.MySettings.Default.LastPreset1 = SavedPreset
                             Global.Dalritec.My.MySettings.Default.LastFormWidth = SavedWidth
+                            Global.Dalritec.My.MySettings.Default.ColormatrixConversion = SavedMatrix
                             window.Show()
                             StartedWith = (window.CmbCommonPreset.SelectedIndex, window.LblPreset.Text, window.Width)
                         End If
@@ -88,6 +89,7 @@ Public Module TheProgram
     ''' <summary>The common preset, its label and the window's width right after the start.</summary>
     Public StartedWith As (Preset As Integer, Label As String, Width As Integer)
     Public Const SavedWidth As Integer = 1100
+    Public Const SavedMatrix As Integer = 3
 
     ''' <summary>
     ''' Removes every row the tests added, one at a time as a user deletes them, so each test

@@ -15,6 +15,7 @@ Public Class VideoTests
                  Assert.Equal("25", CStr(row.Cells("cFramerate").Value))
                  Assert.StartsWith("320x240", CStr(row.Cells("cResolution").Value))
                  Assert.Equal(Clip.Replace(".mp4", "_H264_BASE.mp4"), window.Videos(0).EncodedFile)
+                 Assert.Equal(SavedMatrix, window.Videos(0).ColormatrixIndex)
              End Sub)
     End Sub
 
