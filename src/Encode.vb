@@ -2,7 +2,7 @@ Public Class Encode
     Dim Util As New Util
     Private _ffmpeg As String = ""
     Private _ffmbc As String = ""
-    Public SourceExtensionFiles As String = "avi,mp4,flv,asf,flac,vob,wmv,mts,m2ts,3gp,mov,m2v,mp4,m4a,3g2,mj2,mpg,mpeg"
+    Public SourceExtensionFiles As String = "avi,mp4,flv,asf,flac,vob,wmv,mts,m2ts,3gp,mov,m2v,m4a,3g2,mj2,mpg,mpeg"
     Private _seconds As Integer
     ''' <summary>
     ''' Fills Video from the stream report the converter prints when run with only an input file;

@@ -169,4 +169,28 @@ Public Module TheProgram
                     End Function)
     End Function
 
+    ''' <summary>
+    ''' When the next modal dialog is up, answer does what the user does in it, given all of the
+    ''' dialog's controls.
+    ''' </summary>
+    Public Sub AnswerNextDialog(answer As Action(Of List(Of Control)))
+        Dim waiting As New System.Windows.Forms.Timer With {.Interval = 500}
+        AddHandler waiting.Tick, Sub()
+                                     Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+                                     If dialog Is Nothing Then Exit Sub
+                                     waiting.Stop()
+                                     answer(AllControls(dialog))
+                                 End Sub
+        waiting.Start()
+    End Sub
+
+    Private Function AllControls(parent As Control) As List(Of Control)
+        Dim found As New List(Of Control)
+        For Each child As Control In parent.Controls
+            found.Add(child)
+            found.AddRange(AllControls(child))
+        Next
+        Return found
+    End Function
+
 End Module

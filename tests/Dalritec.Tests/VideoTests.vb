@@ -67,4 +67,21 @@ Public Class VideoTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AddDirectoryAddsEachSupportedFileBelowTheFolder()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        ClearRows()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "dalritec-tests", "directory")
+        Directory.CreateDirectory(Path.Combine(folder, "inner"))
+        File.Copy(Clip, Path.Combine(folder, "inner", "b.mp4"), True)
+        File.WriteAllText(Path.Combine(folder, "notes.txt"), "not a video")
+        OnUi(Sub()
+                 ' The dialog opens on the last folder added; the user accepts it.
+                 Global.Dalritec.My.MySettings.Default.LastPathAdded = folder
+                 AnswerNextDialog(Sub(controls) controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "OK").PerformClick())
+                 UserDoes(window.AddDirectoryToolStripMenuItem, "OnClick", EventArgs.Empty)
+                 Assert.Equal({Path.Combine(folder, "inner", "b.mp4")}, window.Videos.Select(Function(v) CStr(v.File)))
+             End Sub)
+    End Sub
+
 End Class
