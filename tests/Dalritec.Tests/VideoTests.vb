@@ -84,4 +84,57 @@ Public Class VideoTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TheBroadcastPresetRunsThroughTheSecondConverterToXdcamMxf()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        AddOnlyRow(window, Clip)
+        Dim output As String = Clip.Replace(".mp4", "_XDCAM_HD_50M.mxf")
+        File.Delete(output)
+        OnUi(Sub()
+                 window.DataGridView1.Rows(0).Cells("cOutputs").Value = "XDCAM_HD_50M"
+                 window.BtnEncode.PerformClick()
+             End Sub)
+        Assert.True(WaitFor(Function() window.Videos(0).EncodingFinished, 120))
+        ' Under 720 lines, scaled to 1280x720; 4:2:2 MPEG-2, interlaced top field first.
+        Dim info As New ProcessStartInfo("ffprobe", "-v error -show_entries stream=codec_name,height,pix_fmt,field_order -of csv=p=0 """ & output & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using probe As Process = Process.Start(info)
+            Assert.Equal("mpeg2video,720,yuv422p,tt", probe.StandardOutput.ReadToEnd().Trim().TrimEnd(","c))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DoubleVelocityHalvesTheClip()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        AddOnlyRow(window, Clip)
+        Dim output As String = Clip.Replace(".mp4", "_H264_HQ.mp4")
+        File.Delete(output)
+        OnUi(Sub()
+                 window.CmbCommonPreset.SelectedIndex = Dalritec.MainWindow.Preset.H264_HQ
+                 window.Velocity.Value = 200
+                 window.BtnEncode.PerformClick()
+             End Sub)
+        Assert.True(WaitFor(Function() window.Videos(0).EncodingFinished))
+        Assert.InRange(DurationOf(output), 1.9, 2.1)
+    End Sub
+
+    <Fact>
+    Public Sub CancelStopsTheConverterAndLeavesTheRowUnfinished()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        Dim longClip As String = MakeMedia("long.mp4", "-f lavfi -i testsrc=duration=120:size=640x480:rate=25 -c:v libx264 -preset ultrafast -pix_fmt yuv420p")
+        AddOnlyRow(window, longClip)
+        Dim video As Dalritec.Video = OnUi(Function() window.Videos(0))
+        OnUi(Sub()
+                 window.DataGridView1.Rows(0).Cells("cOutputs").Value = "H264_HQ"
+                 window.BtnEncode.PerformClick()
+             End Sub)
+        Assert.True(WaitFor(Function() video.Encoding AndAlso video.Progress > 0))
+        OnUi(Sub()
+                 window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells("cCancel")
+                 UserDoes(window.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(window.cCancel.Index, 0))
+             End Sub)
+        Assert.True(WaitFor(Function() Not video.Encoding, 30))
+        Assert.False(video.EncodingFinished)
+        Assert.Equal(0, video.Progress)
+    End Sub
+
 End Class
