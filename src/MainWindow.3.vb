@@ -386,6 +386,7 @@ Partial Public Class MainWindow
 
     Private Sub Framestart_ValueChanged(sender As Object, e As EventArgs) Handles FrameStart.ValueChanged
         HScrollBar1.Value = FrameStart.Value
+        Videos(DataGridView1.CurrentRow.Index).EncodingStartAt = HScrollBar1.Value
         LblTimeStart.Text = "( " & Util.SecondsToTime(HScrollBar1.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
         TIThumbnail.Enabled = False
         TIThumbnail.Enabled = True
@@ -393,6 +394,7 @@ Partial Public Class MainWindow
 
     Private Sub FrameEnd_ValueChanged(sender As Object, e As EventArgs) Handles FrameEnd.ValueChanged
         HScrollBar2.Value = FrameEnd.Value
+        Videos(DataGridView1.CurrentRow.Index).EncodingEndAt = HScrollBar2.Value
         LblTimeEnd.Text = "( " & Util.SecondsToTime(HScrollBar2.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
         TIThumbnail.Enabled = False
         TIThumbnail.Enabled = True

@@ -42,40 +42,30 @@ Partial Public Class MainWindow
     ''' panels.
     ''' </summary>
     Public Sub PutVideoDetailPanels(Video As Video)
+        ' The frame boxes write the trim back into the selected video as they change, so the
+        ' video's own trim is read before they are set.
         Dim lastFrame As Integer = CInt(Video.Framerate * Video.DurationInSeconds)
+        Dim startAt As Integer = Video.EncodingStartAt
+        Dim endAt As Integer = If(Video.EncodingEndAt < lastFrame, Video.EncodingEndAt, lastFrame)
 
-        Try
-            HScrollBar1.Minimum = 0
-            FrameStart.Minimum = HScrollBar1.Minimum
-            HScrollBar1.Maximum = lastFrame
-            HScrollBar1.Value = 0
-        Catch ex As Exception
-        End Try
-        If Video.EncodingStartAt > 0 Then
-            HScrollBar1.Value = Video.EncodingStartAt
-            FrameStart.Value = Video.EncodingStartAt
-        Else
-            FrameStart.Maximum = lastFrame
-            FrameStart.Value = HScrollBar1.Value
-            LblTimeStart.Text = "( " & Util.SecondsToTime(HScrollBar1.Value / CInt(Video.Framerate)) & " )"
-        End If
+        HScrollBar1.Minimum = 0
+        HScrollBar1.Maximum = lastFrame
+        HScrollBar1.Value = startAt
+        FrameStart.Minimum = 0
+        FrameStart.Maximum = lastFrame
+        FrameStart.Value = startAt
 
-        Try
-            ' The end range starts at the start frame, so the end can't be set before it.
-            HScrollBar2.Minimum = HScrollBar1.Value
-            FrameEnd.Minimum = HScrollBar2.Minimum
-            HScrollBar2.Maximum = lastFrame
-        Catch ex As Exception
-        End Try
-        If Video.EncodingEndAt < lastFrame Then
-            HScrollBar2.Value = Video.EncodingEndAt
-            FrameEnd.Value = Video.EncodingEndAt
-        Else
-            FrameEnd.Minimum = 0
-            FrameEnd.Maximum = lastFrame
-            FrameEnd.Value = lastFrame
-        End If
-        LblTimeEnd.Text = "( " & Util.SecondsToTime(HScrollBar2.Value / CInt(Video.Framerate)) & " )"
+        ' The end range starts at the start frame, so the end can't be set before it.
+        HScrollBar2.Minimum = startAt
+        HScrollBar2.Maximum = lastFrame
+        HScrollBar2.Value = endAt
+        FrameEnd.Minimum = 0
+        FrameEnd.Maximum = lastFrame
+        FrameEnd.Value = endAt
+        FrameEnd.Minimum = startAt
+
+        LblTimeStart.Text = "( " & Util.SecondsToTime(startAt / CInt(Video.Framerate)) & " )"
+        LblTimeEnd.Text = "( " & Util.SecondsToTime(endAt / CInt(Video.Framerate)) & " )"
         TxtDestinationFile.Text = Video.EncodedFile
         FPS.Value = CInt(Video.EncodingFramerate)
         Velocity.Value = CInt(Video.EncodingVelocity)

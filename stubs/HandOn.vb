@@ -4,22 +4,27 @@
 ' streams passed through, and returns its exit code. Windows paths become this system's paths,
 ' and where the bundled program took options of its own, the Debian program gets the options
 ' that do the same.
-Imports System.Diagnostics
+Imports System.Runtime.InteropServices
 Imports System.Linq
 
 Module HandOn
 
+    ''' <summary>
+    ''' Becomes the real tool (exec), so it keeps this process: the caller reads its streams, gets
+    ''' its exit code, and stops it when it stops this stand-in.
+    ''' </summary>
     Function Main(args As String()) As Integer
         Dim handed As List(Of String) = Translate(args.Select(Function(a) a.Replace("\", "/")).ToList())
-        Dim info As New ProcessStartInfo(RealTool, String.Join(" ", handed.Select(AddressOf Quote))) With {.UseShellExecute = False}
-        Using tool As Process = Process.Start(info)
-            tool.WaitForExit()
-            Return tool.ExitCode
-        End Using
+        Dim argv As New List(Of String) From {RealTool}
+        argv.AddRange(handed)
+        argv.Add(Nothing)
+        execvp(RealTool, argv.ToArray())
+        Console.Error.WriteLine(RealTool & ": cannot be run (" & Marshal.GetLastWin32Error() & ")")
+        Return 127
     End Function
 
-    Private Function Quote(argument As String) As String
-        Return """" & argument.Replace("""", "\""") & """"
+    <DllImport("libc", SetLastError:=True)>
+    Private Function execvp(file As String, argv As String()) As Integer
     End Function
 
 #If TOOL = "ffmpeg" Then

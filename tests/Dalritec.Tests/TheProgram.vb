@@ -93,10 +93,12 @@ Public Module TheProgram
 
     ''' <summary>
     ''' Removes every row the tests added, one at a time as a user deletes them, so each test
-    ''' starts with an empty grid.
+    ''' starts with an empty grid and no encode running.
     ''' </summary>
     Public Sub ClearRows()
         Dim window As Dalritec.MainWindow = Main()
+        ' An earlier encode has ended once the Encode button is back.
+        Assert.True(WaitFor(Function() window.BtnEncode.Enabled))
         OnUi(Sub()
                  For i As Integer = window.DataGridView1.Rows.Count - 1 To 0 Step -1
                      window.DataGridView1.Rows.RemoveAt(i)

@@ -54,9 +54,9 @@ Public Class VideoTests
         OnUi(Sub()
                  window.AddVideoRowWithInfo(Clip)
                  window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells(1)
-                 ' Frames 25 to 75 of 25 fps: seconds 1 to 3.
-                 window.Videos(0).EncodingStartAt = 25
-                 window.Videos(0).EncodingEndAt = 75
+                 ' The user types frames 25 to 75 of 25 fps in the frame boxes: seconds 1 to 3.
+                 window.FrameStart.Value = 25
+                 window.FrameEnd.Value = 75
                  window.DataGridView1.Rows(0).Cells("cOutputs").Value = " H264_BASE; RAW_VIDEO"
                  window.BtnEncode.PerformClick()
              End Sub)
