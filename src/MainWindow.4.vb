@@ -387,6 +387,14 @@ Partial Public Class MainWindow
         End If
     End Sub
 
+    Private Sub ChkAspectToAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAspectToAll.CheckedChanged
+        If ChkAspectToAll.Checked Then
+            For Each video As Video In Videos
+                video.AspectRatio = New Resolution(Nothing) With {.AspectRatio = CStr(CmbAspectRatio.SelectedItem)}
+            Next
+        End If
+    End Sub
+
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         CmbResolutions.Enabled = CheckBox1.Checked
     End Sub

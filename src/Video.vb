@@ -588,6 +588,17 @@ Public Class Video
             _ColormatrixIndex = value
         End Set
     End Property
+    ''' <summary>
+    ''' The output aspect ratio chosen in CmbAspectRatio (its AspectRatio text).
+    ''' </summary>
+    Public Property AspectRatio() As Resolution
+        Get
+            Return _AspectRatioInt
+        End Get
+        Set(ByVal value As Resolution)
+            _AspectRatioInt = value
+        End Set
+    End Property
 
     Public Property OutputResolutions() As Resolutions
         Get

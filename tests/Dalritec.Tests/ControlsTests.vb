@@ -73,6 +73,19 @@ Public Class ControlsTests
     End Sub
 
     <Fact>
+    Public Sub AspectRatioGoesToAllVideos()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        AddOnlyRow(window, Clip)
+        OnUi(Sub()
+                 window.AddVideoRowWithInfo(Clip)
+                 window.CmbAspectRatio.SelectedIndex = 7
+                 window.ChkAspectToAll.Checked = True
+                 Assert.All(window.Videos, Sub(video) Assert.Equal(CStr(window.CmbAspectRatio.Items(7)), video.AspectRatio.AspectRatio))
+                 window.ChkAspectToAll.Checked = False
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CheckedOutputResolutionsComeBackWhenTheRowIsSelectedAgain()
         Dim window As Dalritec.MainWindow = TheProgram.Main()
         AddOnlyRow(window, Clip)
