@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Threading
 
 Partial Public Class MainWindow
     Inherits Form
