@@ -160,6 +160,10 @@ Partial Public Class MainWindow
         Dim colCalandar As New CalendarColumn
         DataGridView1.Columns.Add(colCalandar)
 
+        ' Under Mono the menu strip and the details panel lie above the title buttons.
+        tbMinimize.BringToFront()
+        tbMaximize.BringToFront()
+        tbClose.BringToFront()
 
     End Sub
     Protected Overrides ReadOnly Property CreateParams() As CreateParams
@@ -516,7 +520,11 @@ Partial Public Class MainWindow
                 ElseIf Videos(DataGridView1.CurrentRow.Index).EncodingFinished Then
 
                     ' Start the output file.
-                    Process.Start(Videos(e.RowIndex).EncodedFile)
+                    If Type.GetType("Mono.Runtime") Is Nothing Then
+                        Process.Start(Videos(e.RowIndex).EncodedFile)
+                    Else ' Mono starts only programs: the desktop's opener opens the file.
+                        Process.Start("xdg-open", """" & Videos(e.RowIndex).EncodedFile & """")
+                    End If
 
                 End If
 

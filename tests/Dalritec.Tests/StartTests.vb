@@ -19,18 +19,65 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub SavedSettingsComeBackWithTheOthersAtTheirDefaults()
-        TheProgram.Main()
-        OnUi(Sub()
-                 Dim settings = Global.Dalritec.My.MySettings.Default
-                 settings.LastFormHeight = 640
-                 settings.Save()
-                 settings.LastFormHeight = 0
-                 settings.Reload()
-                 Assert.Equal(640, settings.LastFormHeight)
-                 Assert.Equal("False", settings.chkCineform)
-                 Assert.Equal(24.0, settings.RAWDefaultFramerate)
-             End Sub)
+    Public Sub TheCloseButtonSavesTheWindowsSizeAndTheNextStartRestoresIt()
+        ' Two starts of the program itself, on a home of their own, used with the mouse.
+        Dim home As String = Path.Combine(Path.GetTempPath(), "dalritec-tests", "home")
+        If Directory.Exists(home) Then Directory.Delete(home, True)
+        Dim first As Process = StartTheProgram(home)
+        Try
+            Dim window As String = WindowOf(first)
+            Xdotool("windowsize " & window & " 1300 500")
+            Threading.Thread.Sleep(1000)
+            ' The close button sits 20 pixels from the window's right edge, 4 from its top.
+            Dim place As Dictionary(Of String, Integer) = Geometry(window)
+            Xdotool("mousemove " & (place("X") + place("WIDTH") - 27) & " " & (place("Y") + 14) & " click 1")
+            Assert.True(first.WaitForExit(30000), "the close button closes the program")
+        Finally
+            If Not first.HasExited Then first.Kill()
+        End Try
+
+        Dim second As Process = StartTheProgram(home)
+        Try
+            Dim place As Dictionary(Of String, Integer) = Geometry(WindowOf(second))
+            Assert.Equal((1300, 500), (place("WIDTH"), place("HEIGHT")))
+        Finally
+            second.Kill()
+        End Try
     End Sub
+
+    Private Shared ReadOnly shown As New HashSet(Of String)
+
+    Private Shared Function StartTheProgram(home As String) As Process
+        Dim info As New ProcessStartInfo("mono", """" & GetType(Dalritec.MainWindow).Assembly.Location & """") With {.UseShellExecute = False}
+        info.EnvironmentVariables("HOME") = home
+        info.EnvironmentVariables("XDG_DATA_HOME") = Path.Combine(home, ".local", "share")
+        info.EnvironmentVariables("XDG_CONFIG_HOME") = Path.Combine(home, ".config")
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        shown.UnionWith(MainWindows())
+        Return Process.Start(info)
+    End Function
+
+    Private Shared Function MainWindows() As String()
+        Return Xdotool("search --onlyvisible --name ^MainWindow$").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    ''' <summary>The main window that the program, started last, shows.</summary>
+    Private Shared Function WindowOf(program As Process) As String
+        Dim deadline As Date = Now.AddSeconds(60)
+        Do Until program.HasExited OrElse Now > deadline
+            Dim window As String = MainWindows().FirstOrDefault(Function(id) Not shown.Contains(id))
+            If window IsNot Nothing Then
+                ' The program goes on setting the window up after it maps it.
+                Threading.Thread.Sleep(3000)
+                Return window
+            End If
+            Threading.Thread.Sleep(500)
+        Loop
+        Throw New Exception("The program showed no main window")
+    End Function
+
+    Private Shared Function Geometry(window As String) As Dictionary(Of String, Integer)
+        Return Xdotool("getwindowgeometry --shell " & window).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(line) line.Split("="c)).ToDictionary(Function(pair) pair(0), Function(pair) CInt(pair(1)))
+    End Function
 
 End Class

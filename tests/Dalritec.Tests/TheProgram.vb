@@ -125,6 +125,16 @@ Public Module TheProgram
         End Using
     End Function
 
+    ''' <summary>Runs xdotool, the user's mouse and keyboard on the X display, and returns what it prints.</summary>
+    Public Function Xdotool(arguments As String) As String
+        Dim info As New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p As Process = Process.Start(info)
+            Dim text As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text
+        End Using
+    End Function
+
     ''' <summary>A media file's duration in seconds, as ffprobe reads it.</summary>
     Public Function DurationOf(file As String) As Double
         Dim info As New ProcessStartInfo("ffprobe", "-v error -show_entries format=duration -of csv=p=0 """ & file & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}

@@ -20,6 +20,24 @@ Public Class VideoTests
     End Sub
 
     <Fact>
+    Public Sub AddOffersTheVideoTypesAndAddsThePickedFile()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        ClearRows()
+        Dim types As String = ""
+        OnUi(Sub()
+                 ' The user reads "Files of type", types the clip's name and presses Open.
+                 AnswerNextDialog(Sub(controls)
+                                      types = String.Join("|", controls.OfType(Of ComboBox).Where(Function(box) box.DropDownStyle = ComboBoxStyle.DropDownList).Select(Function(box) box.Text))
+                                      controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = Clip
+                                      controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Open").PerformClick()
+                                  End Sub)
+                 UserDoes(window.AddToolStripMenuItem, "OnClick", EventArgs.Empty)
+             End Sub)
+        Assert.Contains("Supported Video Sources (*.avi;*.mp4;", types)
+        Assert.Equal({Clip}, OnUi(Function() window.Videos.Select(Function(v) CStr(v.File)).ToArray()))
+    End Sub
+
+    <Fact>
     Public Sub AFileTheConverterCannotReadAddsNoRow()
         ClearRows()
         Dim window As Dalritec.MainWindow = TheProgram.Main()
@@ -65,6 +83,25 @@ Public Class VideoTests
         For Each output In outputs
             Assert.InRange(DurationOf(output), 1.9, 2.1)
         Next
+
+        ' PLAY hands the encoded file to the desktop's opener: here one that writes down what it got.
+        Dim opener As String = Path.Combine(Path.GetDirectoryName(Clip), "opener")
+        Directory.CreateDirectory(opener)
+        File.WriteAllText(Path.Combine(opener, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" > """ & opener & "/opened""" & vbLf)
+        Run("chmod", "+x """ & Path.Combine(opener, "xdg-open") & """")
+        File.Delete(Path.Combine(opener, "opened"))
+        Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", opener & ":" & searchPath)
+        Try
+            OnUi(Sub()
+                     window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells("cCancel")
+                     UserDoes(window.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(window.cCancel.Index, 0))
+                 End Sub)
+            Assert.True(WaitFor(Function() File.Exists(Path.Combine(opener, "opened")), 10))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+        End Try
+        Assert.Equal(OnUi(Function() window.Videos(0).EncodedFile), File.ReadAllText(Path.Combine(opener, "opened")).Trim())
     End Sub
 
     <Fact>
