@@ -202,6 +202,7 @@ Partial Public Class RAWConverter
             Dim DirInfo As New DirectoryInfo(Directory)
             ' The pattern list ends with ";", so the split also yields an empty pattern.
             For Each pat As String In OpenFileDialog1.Filter.Split("|")(1).Split(";")
+                If pat = "" Then Continue For ' Mono throws for it; Windows finds nothing
                 For Each FileAux As FileInfo In DirInfo.GetFiles(pat, SearchOption.AllDirectories).OrderBy(Function(f) f.FullName) ' in name order, as on Windows
                     ' GetFiles matches a three-letter extension pattern against longer extensions
                     ' too, so "*.tif" also returns .tiff files and "*.jpg" also returns .jpeg
@@ -340,7 +341,8 @@ Partial Public Class RAWConverter
 
     Private Sub DataGridView1_CellClick1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         If e.RowIndex >= 0 Then
-            DataGridView1.Rows(e.RowIndex).Selected = True
+            ' Mono raises CellClick on the press, before its own cell selection clears the row's.
+            BeginInvoke(Sub() DataGridView1.Rows(e.RowIndex).Selected = True)
             tiPreview.Enabled = False
             tiPreview.Enabled = True
         End If
@@ -354,7 +356,7 @@ Partial Public Class RAWConverter
     Private Sub DataGridView1_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView1.RowsRemoved
         If e.RowCount = 0 Then Exit Sub ' Mono raises this for Rows.Clear() of an empty grid too.
         If CanRemoveItems Then
-            Video.RAWFiles.RemoveAt(e.RowIndex)
+            Video.RAWFiles.RemoveRange(e.RowIndex, e.RowCount)
         Else
             CanRemoveItems = True
         End If
@@ -504,7 +506,7 @@ Partial Public Class RAWConverter
                 End If
             End If
         Next
-        If TotalFilesToConvert = 0 Then
+        If TotalFilesToConvert <= 0 Then ' the rows done are taken off at every tick
             AllEncodesCompleted = True
         End If
 

@@ -341,6 +341,10 @@ Partial Public Class RAWConverter
             End If
             theFileinRoot = Video.RAWFiles(I).File.ToString.Replace(Path.GetExtension(Video.RAWFiles(I).File), ".tiff")
             thefiledestination = Video.RAWPathDestination & Video.RAWFiles(I).Filename.ToString.Replace(Path.GetExtension(Video.RAWFiles(I).Filename), ".tiff")
+            If DoPreview AndAlso theFileinRoot = Video.RAWFiles(I).File Then ' a .tiff source: the decoder's output would be the source itself
+                PreviewFile = ""
+                Exit For
+            End If
             ' The reel stamp is fixed on the first processed file, so every frame of one run
             ' shares it even if the clock moves on.
             If reel = "" Then
@@ -367,7 +371,7 @@ Partial Public Class RAWConverter
                 File.Move(theFileinRoot, thedestinationpath)
             End If
             If Video.RAWFiles.Count > 0 Then
-                If ChkDeleteSources.Checked Then
+                If ChkDeleteSources.Checked And Not DoPreview Then
                     File.Delete(Video.RAWFiles(I).File)
                 End If
             End If

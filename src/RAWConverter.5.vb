@@ -95,11 +95,12 @@ Partial Public Class RAWConverter
         preset.ReadLine()
         preset.ReadLine()
         cmbColorspace.SelectedIndex = preset.ReadLine
-        cmbWB.SelectedIndex = preset.ReadLine
+        Dim whiteBalance As Integer = preset.ReadLine ' set after the multipliers, which switch it to Manual
         UD_rgb_r.Value = preset.ReadLine
         UD_rgb_g.Value = preset.ReadLine
         UD_rgb_b.Value = preset.ReadLine
         UD_rgb_g2.Value = preset.ReadLine
+        cmbWB.SelectedIndex = whiteBalance
         cmbInterpolation.SelectedIndex = preset.ReadLine
         UD_s.Value = preset.ReadLine
         ud_k.Value = preset.ReadLine
@@ -154,9 +155,9 @@ Partial Public Class RAWConverter
 
 #Region "Add Audio"
   Private Sub btnAddAudio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAudio.Click
-    Dim result As DialogResult = OpenFileDialog2.ShowDialog()
+    Dim result As DialogResult = OpenFileDialog3.ShowDialog()
     If result = Windows.Forms.DialogResult.OK Then
-      For Each f As String In OpenFileDialog2.FileNames
+      For Each f As String In OpenFileDialog3.FileNames
         Dim fc As FileInfo = New FileInfo(f)
         If "wav,mp3,aac,m4a".ToLower.ToString.Split(",").Contains(fc.Extension.ToLower.Replace(".", "")) Then
           txtRAWAddAudioFile.Text = f

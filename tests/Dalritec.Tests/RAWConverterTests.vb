@@ -1,35 +1,167 @@
-' Jobs 13 and 14 through the RAW decoder's stand-in: a RAW image is added, converted to a TIFF
-' frame in the destination folder and marked encoded.
+' Jobs 13 to 15 through the RAW decoder's stand-in: images are added and cleared, RAW images are
+' converted to TIFF frames in the destination folder, previewed, and the decoder's settings and
+' an audio track are picked from their files.
 Public Class RAWConverterTests
 
-    <Fact>
-    Public Sub ConvertingARawImageWritesATiffFrame()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "dalritec-tests", "raw")
+    Private Shared Function FreshFolder(name As String) As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "dalritec-tests", name)
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
         Directory.CreateDirectory(folder)
-        ' The RAW decoder knows a headerless file of this size (an Olympus C770UZ frame).
-        Dim raw As String = Path.Combine(folder, "frame.cr2")
-        Dim bytes(5939200 - 1) As Byte
-        Call New Random(7).NextBytes(bytes)
-        File.WriteAllBytes(raw, bytes)
+        Return folder
+    End Function
 
+    <Fact>
+    Public Sub ConvertingTheSelectedRawImagesWritesTiffFramesAndEnablesOk()
+        Dim folder As String = FreshFolder("raw")
+        Dim converter As Dalritec.RAWConverter = NewSequence()
+        ' With AHD interpolation three frames take longer than a tick of the progress timer.
+        OnUi(Sub() converter.cmbInterpolation.SelectedItem = "Interpolation AHD")
+        ' One frame is converted; three more are added, then all are selected and converted.
+        For Each frames In {({1}), ({2, 3, 4})}
+            For Each i In frames
+                ' The RAW decoder knows a headerless file of this size (an Olympus C770UZ frame).
+                Dim bytes(5939200 - 1) As Byte
+                Call New Random(i).NextBytes(bytes)
+                File.WriteAllBytes(Path.Combine(folder, "frame" & i & ".cr2"), bytes)
+                OnUi(Sub() converter.AddVideoRowWithInfo(Path.Combine(folder, "frame" & i & ".cr2")))
+            Next
+            Assert.True(WaitFor(Function() Not converter.tiPreview.Enabled))
+            OnUi(Sub()
+                     Assert.Equal("NO, NEED CONVERSION", converter.DataGridView1.Rows(frames(0) - 1).Cells(6).Value)
+                     If frames.Length > 1 Then converter.BtnSelectAll.PerformClick()
+                     converter.BtnConvert.PerformClick()
+                 End Sub)
+            ' OK comes back once every frame is renamed into the destination folder.
+            Assert.True(WaitFor(Function() converter.BtnEncode.Enabled))
+        Next
+
+        Dim written As String() = OnUi(Function() converter.Video.RAWFiles.Select(Function(raw) CStr(raw.EncodedFile)).ToArray())
+        Assert.All(written, Sub(frame)
+                               Assert.Equal(folder, Path.GetDirectoryName(frame))
+                               Assert.StartsWith("_DALRITEC_", Path.GetFileName(frame))
+                               ' A TIFF file starts with "II*" (little-endian) or "MM" and 42.
+                               Dim header As Byte() = File.ReadAllBytes(frame).Take(4).ToArray()
+                               Assert.True(header.SequenceEqual(New Byte() {&H49, &H49, 42, 0}) OrElse header.SequenceEqual(New Byte() {&H4D, &H4D, 0, 42}))
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddDirectoryAddsEveryImageAndClearEmptiesTheSequence()
+        Dim frames As String = SequenceTests.MakeFrames("raw-directory", 3)
         Dim converter As Dalritec.RAWConverter = NewSequence()
         OnUi(Sub()
-                 converter.AddVideoRowWithInfo(raw)
-                 Assert.Equal("NO, NEED CONVERSION", converter.DataGridView1.Rows(0).Cells(6).Value)
-             End Sub)
-        ' As a user does, convert once the settings' preview has been shown.
-        Assert.True(WaitFor(Function() Not converter.tiPreview.Enabled))
-        OnUi(Sub() converter.BtnConvert.PerformClick())
+                 Global.Dalritec.My.MySettings.Default.LastPathAdded = frames
+                 AnswerNextDialog(Sub(controls) controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "OK").PerformClick())
+                 UserDoes(converter.AddDirectoryToolStripMenuItem, "OnClick", EventArgs.Empty)
+                 Assert.Equal(3, converter.Video.RAWFiles.Count)
+                 ' The handler goes on to the preview of the settings.
+                 Assert.True(converter.tiPreview.Enabled)
 
-        ' The frame is renamed into the destination folder once the decoder has written it.
-        Assert.True(WaitFor(Function() CStr(converter.DataGridView1.Rows(0).Cells("cStatus").Value) = "Encoded" AndAlso File.Exists(CStr(converter.Video.RAWFiles(0).EncodedFile))))
-        Dim frame As String = OnUi(Function() CStr(converter.Video.RAWFiles(0).EncodedFile))
-        Assert.Equal(folder, Path.GetDirectoryName(frame))
-        Assert.StartsWith("_DALRITEC_", Path.GetFileName(frame))
-        ' A TIFF file starts with "II*" (little-endian) or "MM" and 42.
-        Dim header As Byte() = File.ReadAllBytes(frame).Take(4).ToArray()
-        Assert.True(header.SequenceEqual(New Byte() {&H49, &H49, 42, 0}) OrElse header.SequenceEqual(New Byte() {&H4D, &H4D, 0, 42}))
+                 converter.BtnClear.PerformClick()
+                 Assert.Empty(converter.Video.RAWFiles)
+             End Sub)
+    End Sub
+
+    ''' <summary>A small uncompressed DNG (black level 64, white level 4000) that the RAW decoder reads.</summary>
+    Private Shared Sub WriteDng(target As String, width As Integer, height As Integer)
+        ' Tag, type, count and value of each entry; the image data follows the entries (tag 273).
+        Dim entries(,) As Integer = {{254, 4, 1, 0}, {256, 4, 1, width}, {257, 4, 1, height}, {258, 3, 1, 16}, {259, 3, 1, 1}, {262, 3, 1, 32803},
+            {273, 4, 1, 8 + 2 + 16 * 12 + 4}, {277, 3, 1, 1}, {278, 4, 1, height}, {279, 4, 1, width * height * 2}, {284, 3, 1, 1},
+            {33421, 3, 2, &H20002}, {33422, 1, 4, &H2010100}, {50706, 1, 4, &H401}, {50714, 4, 1, 64}, {50717, 4, 1, 4000}}
+        Using writer As New BinaryWriter(File.Create(target))
+            writer.Write(New Byte() {&H49, &H49, 42, 0})
+            writer.Write(8)
+            writer.Write(CUShort(16))
+            For i As Integer = 0 To 15
+                writer.Write(CUShort(entries(i, 0)))
+                writer.Write(CUShort(entries(i, 1)))
+                writer.Write(entries(i, 2))
+                writer.Write(entries(i, 3))
+            Next
+            writer.Write(0)
+            Dim random As New Random(width)
+            For i As Integer = 1 To width * height
+                writer.Write(CUShort(random.Next(64, 4000)))
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>Clicks a row's file name cell with the mouse and waits for the preview it starts.</summary>
+    Private Shared Sub ClickRowAndWaitForItsPreview(converter As Dalritec.RAWConverter, row As Integer)
+        Dim cell As Drawing.Point = OnUi(Function()
+                                             Dim box As Drawing.Rectangle = converter.DataGridView1.GetCellDisplayRectangle(1, row, False)
+                                             Return converter.DataGridView1.PointToScreen(New Drawing.Point(box.X + box.Width \ 2, box.Y + box.Height \ 2))
+                                         End Function)
+        Xdotool("mousemove " & cell.X & " " & cell.Y & " click 1")
+        Assert.True(WaitFor(Function() converter.tiPreview.Enabled, 10))
+        Assert.True(WaitFor(Function() Not converter.tiPreview.Enabled))
+    End Sub
+
+    <Fact>
+    Public Sub PreviewShowsTheClickedRowAndLeavesEverySourceWhereItIs()
+        Dim folder As String = FreshFolder("raw-preview")
+        Dim sources As String() = {MakeMedia(Path.Combine("raw-preview", "c.tiff"), "-f lavfi -i testsrc=size=160x120 -frames:v 1"), Path.Combine(folder, "b.cr2")}
+        WriteDng(sources(1), 96, 64)
+        Dim converter As Dalritec.RAWConverter = NewSequence()
+        OnUi(Sub()
+                 converter.ChkDeleteSources.Checked = True
+                 For Each source In sources
+                     converter.AddVideoRowWithInfo(source)
+                 Next
+                 converter.pic_preview1.Image = Nothing
+             End Sub)
+
+        ClickRowAndWaitForItsPreview(converter, 0)
+        ClickRowAndWaitForItsPreview(converter, 1)
+        Assert.Equal(New Drawing.Size(96, 64), OnUi(Function() converter.pic_preview1.Image.Size))
+        OnUi(Sub() converter.ChkDeleteSources.Checked = False)
+        Assert.All(sources, Sub(source) Assert.True(File.Exists(source), source))
+        Assert.Equal(sources, OnUi(Function() converter.Video.RAWFiles.Select(Function(raw) CStr(raw.File)).ToArray()))
+    End Sub
+
+    <Fact>
+    Public Sub ALoadedPresetComesBackAsSaved()
+        Dim preset As String = Path.Combine(FreshFolder("raw-preset"), "camera.crp")
+        Dim converter As Dalritec.RAWConverter = NewSequence()
+        OnUi(Sub()
+                 converter.UD_rgb_r.Value = 2.5D
+                 converter.cmbWB.SelectedItem = "Camera"
+                 ' The user types the preset's name, presses Save, then OK on the message.
+                 AnswerNextDialog(Sub(controls)
+                                      AnswerNextDialog(Sub(message) message.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "OK").PerformClick())
+                                      controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = preset
+                                      controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Save").PerformClick()
+                                  End Sub)
+                 converter.BtnSavePreset.PerformClick()
+             End Sub)
+        Assert.True(WaitFor(Function() Application.OpenForms.Cast(Of Form).All(Function(form) Not form.Modal)))
+        OnUi(Sub()
+                 converter.UD_rgb_r.Value = 1.5D
+                 Assert.Equal("Manual", converter.cmbWB.SelectedItem)
+                 AnswerNextDialog(Sub(controls)
+                                      controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = preset
+                                      controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Open").PerformClick()
+                                  End Sub)
+                 converter.BtnLoadPreset.PerformClick()
+                 Assert.Equal(("Camera", 2.5D), (CStr(converter.cmbWB.SelectedItem), converter.UD_rgb_r.Value))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddAudioOffersTheAudioFilesAndKeepsThePickedOne()
+        Dim track As String = MakeMedia("track.wav", "-f lavfi -i sine=duration=1")
+        Dim converter As Dalritec.RAWConverter = NewSequence()
+        Dim types As String = ""
+        OnUi(Sub()
+                 AnswerNextDialog(Sub(controls)
+                                      types = String.Join("|", controls.OfType(Of ComboBox).Where(Function(box) box.DropDownStyle = ComboBoxStyle.DropDownList).Select(Function(box) box.Text))
+                                      controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = track
+                                      controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Open").PerformClick()
+                                  End Sub)
+                 converter.btnAddAudio.PerformClick()
+                 Assert.Equal((track, track), (converter.txtRAWAddAudioFile.Text, CStr(converter.Video.RAWAddAudioFile)))
+             End Sub)
+        Assert.Contains("Audio track (*.wav;*.mp3;*.aac)", types)
     End Sub
 
 End Class

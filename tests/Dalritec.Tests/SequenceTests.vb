@@ -2,7 +2,7 @@
 ' row's "Images Seq." reopens it for editing, and the row encodes from its frames.
 Public Class SequenceTests
 
-    Private Shared Function MakeFrames(name As String, count As Integer) As String
+    Friend Shared Function MakeFrames(name As String, count As Integer) As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "dalritec-tests", name)
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
         Directory.CreateDirectory(folder)
