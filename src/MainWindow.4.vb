@@ -162,11 +162,12 @@ Partial Public Class MainWindow
         Dim args As String = ""
 
         If v.IsRawSequence Then
-            ' The frames, in RAWFiles order, each shown for one frame at the sequence's rate.
+            ' The frames, in RAWFiles order, each shown for one frame at the sequence's rate; a converted
+            ' frame by its TIFF (a preview leaves its name behind too).
             Dim list As String = myLocalAppDataFolder & "\temp\Dalritec\sequence.txt"
             Dim lines As New List(Of String)
             For Each frame As RAWFile In v.RAWFiles
-                Dim frameFile As String = If(frame.EncodedFile, frame.File).ToString.Replace("\", "/")
+                Dim frameFile As String = If(frame.EncodingCompleted, frame.EncodedFile, frame.File).ToString.Replace("\", "/")
                 lines.Add("file '" & frameFile.Replace("'", "'\''") & "'")
                 lines.Add("duration " & (1 / v.Framerate).ToString(Globalization.CultureInfo.InvariantCulture))
             Next

@@ -337,6 +337,7 @@ Partial Public Class RAWConverter
     Public Sub GridBorra()
         CanRemoveItems = False
         DataGridView1.Rows.Clear()
+        CanRemoveItems = True ' an empty grid raises no RowsRemoved to take the skip
     End Sub
 
     Private Sub DataGridView1_CellClick1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
@@ -355,6 +356,7 @@ Partial Public Class RAWConverter
     ''' </summary>
     Private Sub DataGridView1_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView1.RowsRemoved
         If e.RowCount = 0 Then Exit Sub ' Mono raises this for Rows.Clear() of an empty grid too.
+        If Disposing Then Exit Sub ' Mono empties the grid as the closed window is disposed.
         If CanRemoveItems Then
             Video.RAWFiles.RemoveRange(e.RowIndex, e.RowCount)
         Else

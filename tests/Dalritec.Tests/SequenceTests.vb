@@ -48,6 +48,22 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub ClearInTheWindowImagesSeqOpensFirstEmptiesTheSequence()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        Dim sequence As Dalritec.Video = HandBack(MakeFrames("seq-clear", 3))
+        OnUi(Sub()
+                 ' The user closes the converter; Images Seq. then opens a new one, as after a start.
+                 UserDoes(Global.Dalritec.My.MyProject.Forms.RAWConverter.tbClose, "OnClick", EventArgs.Empty)
+                 window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells(1)
+                 UserDoes(window.LblRaw, "OnClick", EventArgs.Empty)
+                 Dim converter As Dalritec.RAWConverter = Global.Dalritec.My.MyProject.Forms.RAWConverter
+                 Assert.Equal(3, converter.DataGridView1.Rows.Count)
+                 converter.BtnClear.PerformClick()
+                 Assert.Empty(sequence.RAWFiles)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ASequenceEncodesFromItsFramesAtItsFrameRate()
         Dim window As Dalritec.MainWindow = TheProgram.Main()
         Dim sequence As Dalritec.Video = HandBack(MakeFrames("seq-encode", 24))

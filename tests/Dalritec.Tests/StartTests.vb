@@ -26,11 +26,12 @@ Public Class StartTests
         Dim first As Process = StartTheProgram(home)
         Try
             Dim window As String = WindowOf(first)
+            ' Above the test's own windows, as the window the user works in.
+            Xdotool("windowraise " & window)
             Xdotool("windowsize " & window & " 1300 500")
             Threading.Thread.Sleep(1000)
             ' The close button sits 20 pixels from the window's right edge, 4 from its top.
-            Dim place As Dictionary(Of String, Integer) = Geometry(window)
-            Xdotool("mousemove " & (place("X") + place("WIDTH") - 27) & " " & (place("Y") + 14) & " click 1")
+            Xdotool("mousemove --window " & window & " " & (Geometry(window)("WIDTH") - 27) & " 14 click 1")
             Assert.True(first.WaitForExit(30000), "the close button closes the program")
         Finally
             If Not first.HasExited Then first.Kill()
