@@ -115,34 +115,24 @@ Public Module TheProgram
         Return file
     End Function
 
-    ''' <summary>Runs a program to its end and returns its standard error.</summary>
-    Public Function Run(program As String, arguments As String) As String
-        Dim info As New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardError = True}
+    ''' <summary>Runs a program to its end and returns its standard error, or its standard output.</summary>
+    Public Function Run(program As String, arguments As String, Optional output As Boolean = False) As String
+        Dim info As New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardError = Not output, .RedirectStandardOutput = output}
         Using p As Process = Process.Start(info)
-            Dim errors As String = p.StandardError.ReadToEnd()
-            p.WaitForExit()
-            Return errors
-        End Using
-    End Function
-
-    ''' <summary>Runs xdotool, the user's mouse and keyboard on the X display, and returns what it prints.</summary>
-    Public Function Xdotool(arguments As String) As String
-        Dim info As New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(info)
-            Dim text As String = p.StandardOutput.ReadToEnd()
+            Dim text As String = If(output, p.StandardOutput, p.StandardError).ReadToEnd()
             p.WaitForExit()
             Return text
         End Using
     End Function
 
+    ''' <summary>Runs xdotool, the user's mouse and keyboard on the X display, and returns what it prints.</summary>
+    Public Function Xdotool(arguments As String) As String
+        Return Run("xdotool", arguments, True)
+    End Function
+
     ''' <summary>A media file's duration in seconds, as ffprobe reads it.</summary>
     Public Function DurationOf(file As String) As Double
-        Dim info As New ProcessStartInfo("ffprobe", "-v error -show_entries format=duration -of csv=p=0 """ & file & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(info)
-            Dim text As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return Double.Parse(text.Trim(), Globalization.CultureInfo.InvariantCulture)
-        End Using
+        Return Double.Parse(Run("ffprobe", "-v error -show_entries format=duration -of csv=p=0 """ & file & """", True).Trim(), Globalization.CultureInfo.InvariantCulture)
     End Function
 
     ''' <summary>

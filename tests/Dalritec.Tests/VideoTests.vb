@@ -133,10 +133,7 @@ Public Class VideoTests
              End Sub)
         Assert.True(WaitFor(Function() window.Videos(0).EncodingFinished, 120))
         ' Under 720 lines, scaled to 1280x720; 4:2:2 MPEG-2, interlaced top field first.
-        Dim info As New ProcessStartInfo("ffprobe", "-v error -show_entries stream=codec_name,height,pix_fmt,field_order -of csv=p=0 """ & output & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using probe As Process = Process.Start(info)
-            Assert.Equal("mpeg2video,720,yuv422p,tt", probe.StandardOutput.ReadToEnd().Trim().TrimEnd(","c))
-        End Using
+        Assert.Equal("mpeg2video,720,yuv422p,tt", Run("ffprobe", "-v error -show_entries stream=codec_name,height,pix_fmt,field_order -of csv=p=0 """ & output & """", True).Trim().TrimEnd(","c))
     End Sub
 
     <Fact>
