@@ -332,12 +332,13 @@ Partial Public Class RAWConverter
     End Sub
 
     ''' <summary>
-    ''' CanRemoveItems is set first so the RowsRemoved handler leaves Video.RAWFiles intact.
+    ''' CanRemoveItems is False for this clear only, so the RowsRemoved handler leaves Video.RAWFiles
+    ''' intact.
     ''' </summary>
     Public Sub GridBorra()
         CanRemoveItems = False
         DataGridView1.Rows.Clear()
-        CanRemoveItems = True ' an empty grid raises no RowsRemoved to take the skip
+        CanRemoveItems = True
     End Sub
 
     Private Sub DataGridView1_CellClick1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
@@ -350,17 +351,14 @@ Partial Public Class RAWConverter
     End Sub
 
     ''' <summary>
-    ''' Grid row i and Video.RAWFiles(i) must stay aligned. One event is skipped when CanRemoveItems
-    ''' is False, which lets GridBorra empty the grid while keeping the list, and the flag then
-    ''' resets to True.
+    ''' Grid row i and Video.RAWFiles(i) must stay aligned. No entry is removed while CanRemoveItems
+    ''' is False, which lets GridBorra empty the grid while keeping the list.
     ''' </summary>
     Private Sub DataGridView1_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView1.RowsRemoved
         If e.RowCount = 0 Then Exit Sub ' Mono raises this for Rows.Clear() of an empty grid too.
         If Disposing Then Exit Sub ' Mono empties the grid as the closed window is disposed.
         If CanRemoveItems Then
             Video.RAWFiles.RemoveRange(e.RowIndex, e.RowCount)
-        Else
-            CanRemoveItems = True
         End If
 
         If Video.RAWFiles.Count <= 0 Then
