@@ -136,10 +136,7 @@ Public Class ControlsTests
         Dim chosen As String = Path.Combine(Path.GetDirectoryName(Clip), "chosen.mov")
         OnUi(Sub()
                  ' The user types the name in the save dialog's file name box and presses Save.
-                 AnswerNextDialog(Sub(controls)
-                                      controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = chosen
-                                      controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Save").PerformClick()
-                                  End Sub)
+                 AnswerNextFileDialog(chosen, "Save")
                  window.BtnSetOutputFile.PerformClick()
                  window.CmbCommonPreset.SelectedIndex = Dalritec.MainWindow.Preset.H264_HQ
                  Assert.Equal(chosen, window.Videos(0).EncodedFile)

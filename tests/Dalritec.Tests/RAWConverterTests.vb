@@ -51,7 +51,7 @@ Public Class RAWConverterTests
         Dim converter As Dalritec.RAWConverter = NewSequence()
         OnUi(Sub()
                  Global.Dalritec.My.MySettings.Default.LastPathAdded = frames
-                 AnswerNextDialog(Sub(controls) controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "OK").PerformClick())
+                 AnswerNextDialog(Sub(controls) Press(controls, "OK"))
                  UserDoes(converter.AddDirectoryToolStripMenuItem, "OnClick", EventArgs.Empty)
                  Assert.Equal(3, converter.Video.RAWFiles.Count)
                  ' The handler goes on to the preview of the settings.
@@ -127,21 +127,14 @@ Public Class RAWConverterTests
                  converter.UD_rgb_r.Value = 2.5D
                  converter.cmbWB.SelectedItem = "Camera"
                  ' The user types the preset's name, presses Save, then OK on the message.
-                 AnswerNextDialog(Sub(controls)
-                                      AnswerNextDialog(Sub(message) message.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "OK").PerformClick())
-                                      controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = preset
-                                      controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Save").PerformClick()
-                                  End Sub)
+                 AnswerNextFileDialog(preset, "Save", Sub(controls) AnswerNextDialog(Sub(message) Press(message, "OK")))
                  converter.BtnSavePreset.PerformClick()
              End Sub)
         Assert.True(WaitFor(Function() Application.OpenForms.Cast(Of Form).All(Function(form) Not form.Modal)))
         OnUi(Sub()
                  converter.UD_rgb_r.Value = 1.5D
                  Assert.Equal("Manual", converter.cmbWB.SelectedItem)
-                 AnswerNextDialog(Sub(controls)
-                                      controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = preset
-                                      controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Open").PerformClick()
-                                  End Sub)
+                 AnswerNextFileDialog(preset, "Open")
                  converter.BtnLoadPreset.PerformClick()
                  Assert.Equal(("Camera", 2.5D), (CStr(converter.cmbWB.SelectedItem), converter.UD_rgb_r.Value))
              End Sub)
@@ -153,11 +146,7 @@ Public Class RAWConverterTests
         Dim converter As Dalritec.RAWConverter = NewSequence()
         Dim types As String = ""
         OnUi(Sub()
-                 AnswerNextDialog(Sub(controls)
-                                      types = String.Join("|", controls.OfType(Of ComboBox).Where(Function(box) box.DropDownStyle = ComboBoxStyle.DropDownList).Select(Function(box) box.Text))
-                                      controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = track
-                                      controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Open").PerformClick()
-                                  End Sub)
+                 AnswerNextFileDialog(track, "Open", Sub(controls) types = FilesOfType(controls))
                  converter.btnAddAudio.PerformClick()
                  Assert.Equal((track, track), (converter.txtRAWAddAudioFile.Text, CStr(converter.Video.RAWAddAudioFile)))
              End Sub)

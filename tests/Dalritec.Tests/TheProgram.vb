@@ -186,6 +186,28 @@ Public Module TheProgram
         waiting.Start()
     End Sub
 
+    ''' <summary>
+    ''' When the next file dialog is up, the user types name in its file name box and presses the
+    ''' button ("Open", "Save"); first, seen gets the dialog's controls.
+    ''' </summary>
+    Public Sub AnswerNextFileDialog(name As String, button As String, Optional seen As Action(Of List(Of Control)) = Nothing)
+        AnswerNextDialog(Sub(controls)
+                             seen?.Invoke(controls)
+                             controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = name
+                             Press(controls, button)
+                         End Sub)
+    End Sub
+
+    ''' <summary>What a file dialog's "Files of type" box shows.</summary>
+    Public Function FilesOfType(controls As List(Of Control)) As String
+        Return String.Join("|", controls.OfType(Of ComboBox).Where(Function(box) box.DropDownStyle = ComboBoxStyle.DropDownList).Select(Function(box) box.Text))
+    End Function
+
+    ''' <summary>Presses the dialog's button of that text (its access key aside).</summary>
+    Public Sub Press(controls As List(Of Control), button As String)
+        controls.OfType(Of Button).First(Function(candidate) candidate.Text.Replace("&", "") = button).PerformClick()
+    End Sub
+
     Private Function AllControls(parent As Control) As List(Of Control)
         Dim found As New List(Of Control)
         For Each child As Control In parent.Controls

@@ -26,11 +26,7 @@ Public Class VideoTests
         Dim types As String = ""
         OnUi(Sub()
                  ' The user reads "Files of type", types the clip's name and presses Open.
-                 AnswerNextDialog(Sub(controls)
-                                      types = String.Join("|", controls.OfType(Of ComboBox).Where(Function(box) box.DropDownStyle = ComboBoxStyle.DropDownList).Select(Function(box) box.Text))
-                                      controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = Clip
-                                      controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Open").PerformClick()
-                                  End Sub)
+                 AnswerNextFileDialog(Clip, "Open", Sub(controls) types = FilesOfType(controls))
                  UserDoes(window.AddToolStripMenuItem, "OnClick", EventArgs.Empty)
              End Sub)
         Assert.Contains("Supported Video Sources (*.avi;*.mp4;", types)
@@ -115,7 +111,7 @@ Public Class VideoTests
         OnUi(Sub()
                  ' The dialog opens on the last folder added; the user accepts it.
                  Global.Dalritec.My.MySettings.Default.LastPathAdded = folder
-                 AnswerNextDialog(Sub(controls) controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "OK").PerformClick())
+                 AnswerNextDialog(Sub(controls) Press(controls, "OK"))
                  UserDoes(window.AddDirectoryToolStripMenuItem, "OnClick", EventArgs.Empty)
                  Assert.Equal({Path.Combine(folder, "inner", "b.mp4")}, window.Videos.Select(Function(v) CStr(v.File)))
              End Sub)
