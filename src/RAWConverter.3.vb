@@ -499,14 +499,15 @@ Partial Public Class RAWConverter
             End If
         Next
 
+        Dim FilesLeftToConvert As Integer = TotalFilesToConvert
         For i = 0 To DataGridView1.Rows.Count - 1
             If TryCast(DataGridView1.Rows(i).Cells("cEncode"), DataGridViewCheckBoxCell).Value = True Then
                 If Video.RAWFiles(i).EncodingCompleted Then
-                    TotalFilesToConvert -= 1
+                    FilesLeftToConvert -= 1
                 End If
             End If
         Next
-        If TotalFilesToConvert <= 0 Then ' the rows done are taken off at every tick
+        If FilesLeftToConvert <= 0 Then
             AllEncodesCompleted = True
         End If
 

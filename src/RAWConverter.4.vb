@@ -141,7 +141,7 @@ Partial Public Class RAWConverter
         cmbInterpolationIndex = cmbInterpolation.SelectedIndex
 
         ud_b.Value = My.Settings.RAW_b
-        tb_b.Value = My.Settings.RAW_b
+        tb_b.Value = My.Settings.RAW_b * 10
 
         ud_H.Value = My.Settings.RAW_H
 
@@ -171,7 +171,6 @@ Partial Public Class RAWConverter
             My.Settings.RAW_WB_DDL = cmbWB.SelectedIndex
             My.Settings.RAW_Interpolation = cmbInterpolation.SelectedIndex
             My.Settings.RAW_b = ud_b.Value
-            My.Settings.RAW_b = tb_b.Value
             My.Settings.RAW_H = ud_H.Value
             My.Settings.RAW_g = cmbGamma.SelectedIndex
 
@@ -183,11 +182,13 @@ Partial Public Class RAWConverter
 
     Public Function ConvertFiles() As Boolean
 
+        Dim FilesToConvert As Integer = 0 ' every worker counts the same rows
         For I As Integer = 0 To DataGridView1.Rows.Count - 1
             If (TryCast(DataGridView1.Rows(I).Cells("cEncode"), DataGridViewCheckBoxCell)).Value = True Then
-                TotalFilesToConvert = TotalFilesToConvert + 1
+                FilesToConvert = FilesToConvert + 1
             End If
         Next
+        TotalFilesToConvert = FilesToConvert
 
         CancelTiProgress = False
         Dim LastFileIndex As Integer = 0
@@ -240,7 +241,7 @@ Partial Public Class RAWConverter
                 Case 2
                     ' Manual mode passes four multipliers in the order red, green, blue, second
                     ' green.
-                    params = params & " -r " & UD_rgb_r.Value & " " & UD_rgb_g.Value & " " & UD_rgb_b.Value & " " & UD_rgb_g2.Value
+                    params = params & " -r " & UD_rgb_r.Value.ToString(CultureInfo.InvariantCulture) & " " & UD_rgb_g.Value.ToString(CultureInfo.InvariantCulture) & " " & UD_rgb_b.Value.ToString(CultureInfo.InvariantCulture) & " " & UD_rgb_g2.Value.ToString(CultureInfo.InvariantCulture)
             End Select
 
             params = params & " -q " & cmbInterpolationIndex & " "
@@ -249,7 +250,7 @@ Partial Public Class RAWConverter
                 params = params & " -H " & ud_H.Value
                 params = params & " -k " & ud_k.Value
                 params = params & " -S " & UD_s.Value
-                params = params & " -b " & ud_b.Value
+                params = params & " -b " & ud_b.Value.ToString(CultureInfo.InvariantCulture)
             End If
             ' Free-text options are inserted as typed, after the slider options and before the
             ' gamma option.
@@ -329,6 +330,7 @@ Partial Public Class RAWConverter
             Loop
             dcraw.WaitForExit()
             If Not DoPreview Then
+                Video.RAWFiles(I).EncodingError = dcraw.ExitCode <> 0 ' -v writes to standard error on success too
                 Video.RAWFiles(I).EncodingCompleted = True
                 Video.RAWFiles(I).Encoding = False
                 Video.RAWFiles(I).IsValidForVideoEncode = True

@@ -202,9 +202,10 @@ Public Class RAWFile
 
             If errormsg.ToLower.Contains("video:") And Not errormsg.ToLower.Contains("video: none") AndAlso Not errormsg.Contains("Could not find codec parameters for stream 0") Then
                 Dim videoInfo As String = errormsg.Substring(errormsg.ToLower.IndexOf("video:") + "video:".Length + 1)
-                Me.VideoCodec = videoInfo.Split(",")(0)
-                Me.ColorSpace = videoInfo.Split(",")(1)
-                Me.Resolution = videoInfo.Split(",")(2).Substring(1)
+                Dim fields As String() = Text.RegularExpressions.Regex.Split(videoInfo, ",(?![^(]*\))") ' commas inside parentheses stay in their field
+                Me.VideoCodec = fields(0)
+                Me.ColorSpace = fields(1)
+                Me.Resolution = fields(2).Substring(1)
 
                 Me.IsValidForVideoEncode = True
             End If

@@ -135,7 +135,7 @@ Public Class cf
                     Catch ex As Exception
                     End Try
                     WshShell.Run("cmd /c cd", 1, True)
-                    strShell = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\temp\Dalritec\dalritec_lib9.exe """ & strFilePathName & """ " & """" & "C:\Users\PC\AppData\Local\temp\Dalritec\redstills\bn%04d.dpx"
+                    strShell = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\temp\Dalritec\dalritec_lib9.exe """ & strFilePathName & """ " & """" & strOutPutFilePathName & """"
                     WshShell.CurrentDirectory = System.IO.Path.GetDirectoryName(strFilePathName)
                     If fso.FileExists("r2cf.exe") Then
                     Else
@@ -146,24 +146,24 @@ Public Class cf
                         Dim myanswer As Microsoft.VisualBasic.MsgBoxResult
                         myanswer = MsgBox("Auto delete the incomplete file (" & strOutPutFilePathName & ")?", MsgBoxStyle.YesNo, "R2CF script")
                         If myanswer = MsgBoxResult.Yes Then
-                            fso.DeleteFile(strOutPutFilePathName)
+                            If fso.FileExists(strOutPutFilePathName) Then fso.DeleteFile(strOutPutFilePathName) ' the converter may have written nothing
                         End If
                     End If
 
                     If lngOption = 2 Then
-                        fso.DeleteFile(strOutPutFilePathName)
+                        If fso.FileExists(strOutPutFilePathName) Then fso.DeleteFile(strOutPutFilePathName)
                         lngOption = WshShell.Run(strShell, 1, True)
                         If lngOption = 1 Then
                             Dim myanswer3 As Microsoft.VisualBasic.MsgBoxResult
                             myanswer3 = MsgBox("Auto delete the incomplete file (" & strOutPutFilePathName & ")?", MsgBoxStyle.YesNo, "R2CF script")
                             If myanswer3 = MsgBoxResult.Yes Then
-                                fso.DeleteFile(strOutPutFilePathName)
+                                If fso.FileExists(strOutPutFilePathName) Then fso.DeleteFile(strOutPutFilePathName)
                             End If
                         End If
                     End If
 
                     If lngOption = 2 Then
-                        fso.DeleteFile(strOutPutFilePathName)
+                        If fso.FileExists(strOutPutFilePathName) Then fso.DeleteFile(strOutPutFilePathName)
                         Try
                             System.IO.File.AppendAllText(CStr(temppath) & "errors.txt", "failed to convert  " & CStr(strFilePathName) & " " & vbCrLf)
                         Catch ex As Exception

@@ -54,6 +54,8 @@ Public Class RAWConverterTests
                  AnswerNextDialog(Sub(controls) Press(controls, "OK"))
                  UserDoes(converter.AddDirectoryToolStripMenuItem, "OnClick", EventArgs.Empty)
                  Assert.Equal(3, converter.Video.RAWFiles.Count)
+                 ' The colour space field "yuvj420p(pc, bt470bg/unknown/unknown)" keeps its commas.
+                 Assert.StartsWith("160x120", CStr(converter.DataGridView1.Rows(0).Cells(2).Value))
                  ' The handler goes on to the preview of the settings.
                  Assert.True(converter.tiPreview.Enabled)
 
@@ -138,6 +140,41 @@ Public Class RAWConverterTests
                  converter.BtnLoadPreset.PerformClick()
                  Assert.Equal(("Camera", 2.5D), (CStr(converter.cmbWB.SelectedItem), converter.UD_rgb_r.Value))
              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OnACommaDecimalSystemTheDecoderGetsDotDecimalsAndClosingKeepsTheBrightness()
+        Dim folder As String = FreshFolder("raw-comma")
+        Dim log As String = Path.Combine(folder, "decoder.log")
+        Dim recorder As String = Path.Combine(folder, "decoder")
+        File.WriteAllText(recorder, "#!/bin/sh" & vbLf & "echo ""$@"" >> '" & log & "'" & vbLf & "exec '" & Dalritec.MainWindow._dcraw.Replace("\", "/") & "' ""$@""" & vbLf)
+        Run("chmod", "+x " & recorder)
+        WriteDng(Path.Combine(folder, "a.cr2"), 96, 64)
+        Dim converter As Dalritec.RAWConverter = NewSequence()
+        Dim decoder As String = Dalritec.MainWindow._dcraw
+        Try
+            Dalritec.MainWindow._dcraw = recorder
+            OnUi(Sub()
+                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                     converter.AddVideoRowWithInfo(Path.Combine(folder, "a.cr2"))
+                     converter.DataGridView1.Rows(0).Selected = True
+                     converter.UD_rgb_r.Value = 1.5D
+                     converter.ud_b.Value = 1.5D
+                 End Sub)
+            Assert.True(WaitFor(Function() File.Exists(log) AndAlso Not converter.tiPreview.Enabled))
+            Assert.Contains(" -r 1.5 1", File.ReadAllText(log))
+        Finally
+            Dalritec.MainWindow._dcraw = decoder
+            OnUi(Sub()
+                     Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+                     converter.cmbWB.SelectedItem = "Camera"
+                 End Sub)
+        End Try
+
+        ' The close button saves the settings; the window opened next loads them.
+        OnUi(Sub() UserDoes(converter.tbClose, "OnClick", EventArgs.Empty))
+        converter = NewSequence()
+        Assert.Equal((1.5D, 15), OnUi(Function() (converter.ud_b.Value, converter.tb_b.Value)))
     End Sub
 
     <Fact>
