@@ -22,7 +22,7 @@ Public Class CheckBoxComboBoxCell
 
             For i As Integer = 0 To ctl.Items.Count - 1
 
-                If Me.Value.ToLower.Contains(ctl.Items(i).ToString.ToLower) Then
+                If Convert.ToString(Me.Value).ToLower.Contains(ctl.Items(i).ToString.ToLower) Then
 
                     ctl.CheckBoxItems(i).Checked = True
                     elementoEncontrado = True
@@ -59,7 +59,7 @@ Public Class CheckBoxComboBoxCell
 
     Public Overrides ReadOnly Property DefaultNewRowValue() As Object
         Get
-            Return Date.Now.ToString
+            Return ""
         End Get
     End Property
 

@@ -65,8 +65,8 @@ Friend Class CheckBoxComboBoxEditingControl
 
         If Not strDigits = "" Then
 
-            Me.Text = strDigits.Substring(1)
-            Return strDigits.Substring(1)
+            Me.Text = strDigits.Substring(2)
+            Return strDigits.Substring(2)
         Else
             Me.Text = strDigits
             Return strDigits

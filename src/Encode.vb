@@ -72,6 +72,7 @@ Public Class Encode
             If Video.IsValid = False Then
                 MsgBox("Sorry video not supported at this time")
             End If
+            Return True
 
         Else
             ' Without the converter nothing can be read, so the call ends with False.
@@ -94,12 +95,12 @@ Public Class Encode
                     If Video.Extension = ".flv" Then
                         If st.ToLower.Contains("width") And st.ToLower.Contains(":") Then
                             ' The value starts two characters after the colon and may carry
-                            ' decimals, so it goes through CDbl before CInt, e.g. "1280.000" gives
-                            ' 1280.
-                            Info_Width = CInt(CDbl(st.Substring(st.IndexOf(":", st.ToLower.IndexOf("width") + "width".Length) + 2)))
+                            ' decimals, so it is read as a Double with a dot before CInt, e.g.
+                            ' "1280.000" gives 1280.
+                            Info_Width = CInt(Double.Parse(st.Substring(st.IndexOf(":", st.ToLower.IndexOf("width") + "width".Length) + 2), Globalization.CultureInfo.InvariantCulture))
                         End If
                         If st.ToLower.Contains("height") And st.ToLower.Contains(":") Then
-                            Info_Height = CInt(CDbl(st.Substring(st.IndexOf(":", st.ToLower.IndexOf("height") + "height".Length) + 2)))
+                            Info_Height = CInt(Double.Parse(st.Substring(st.IndexOf(":", st.ToLower.IndexOf("height") + "height".Length) + 2), Globalization.CultureInfo.InvariantCulture))
                         End If
                         ' This is set on every line, so it ends up with the last width and height
                         ' seen.
@@ -119,7 +120,7 @@ Public Class Encode
 
                     Else
                         If st.ToLower.Contains("title") And st.ToLower.Contains(":") Then
-                            Video.Title = st.Substring(st.IndexOf(":"))
+                            Video.Title = st.Substring(st.IndexOf(":") + 1)
                         End If
                         If st.ToLower.Contains("author") And st.ToLower.Contains(":") Then
                             Video.Author = st.Substring(st.IndexOf(":", st.ToLower.IndexOf("author") + "author".Length) + 1)
@@ -209,7 +210,7 @@ Public Class Encode
                     If st.ToLower.Contains("frame rate:") Then
                         Dim framerate_pos As Integer
                         framerate_pos = st.IndexOf("frame rate: ")
-                        Video.Framerate = st.Substring(framerate_pos + "frame rate: ".Length, st.IndexOf(" "))
+                        Video.Framerate = st.Substring(framerate_pos + "frame rate: ".Length).Split(" ")(0)
                         Dim b As String = ""
                     End If
                     ' This check comes after the "frame rate:" check, so on a line holding both,

@@ -104,9 +104,9 @@ Partial Public Class MainWindow
 
             If Not File.Exists(_dcraw) Then
                 File.WriteAllBytes(_dcraw, My.Resources.dcraw)
-                If Not File.Exists(_simpledcraw) Then
-                    File.WriteAllBytes(_simpledcraw, My.Resources.simple_dcraw)
-                End If
+            End If
+            If Not File.Exists(_simpledcraw) Then
+                File.WriteAllBytes(_simpledcraw, My.Resources.simple_dcraw)
             End If
 
             If Not File.Exists(_mkvmerge) Then
@@ -429,7 +429,7 @@ Partial Public Class MainWindow
 
         My.Settings.Col1Width = CInt(DataGridView1.Columns(1).Width)
         My.Settings.ColOutputsWidth = CInt(DataGridView1.Columns(8).Width)
-        My.Settings.LastPreset1 = CmbCommonPreset.SelectedItem
+        My.Settings.LastPreset1 = CmbCommonPreset.SelectedIndex
 
         My.Settings.chkCineform = CStr(chkCineform.Checked)
         My.Settings.Save()
@@ -469,10 +469,10 @@ Partial Public Class MainWindow
             Dim OutputPresets As New Presets
 
             For ii As Integer = 0 To ComboBox.Items.Count - 1
-                Dim cboOutputformat = ComboBox.SelectedText
+                Dim cboOutputformat = ComboBox.Items(ii).ToString
 
 
-                OutputPresets.Add(New Dalritec.Preset(ComboBox.SelectedText))
+                If CType(ComboBox, CheckBoxComboBox).CheckBoxItems(ii).Checked Then OutputPresets.Add(New Dalritec.Preset(cboOutputformat))
 
                 For iii As Integer = 0 To Videos(DataGridView1.CurrentRow.Index).OutputResolutions.Count - 1
 
@@ -501,9 +501,8 @@ Partial Public Class MainWindow
                 FPS.Value = CInt(Videos(DataGridView1.CurrentRow.Index).EncodingFramerate)
             End If
 
+            LblPreset.Text = ComboBox.SelectedItem.ToString
         End If
-
-        LblPreset.Text = ComboBox.SelectedItem.ToString
 
     End Sub
 
@@ -592,7 +591,7 @@ Partial Public Class MainWindow
             If RAWConverter.MainWindowVideoIndex > -1 Then
 
 
-                Select Case DataGridView1.CurrentRow.Index
+                Select Case e.RowIndex
 
                     Case Is < RAWConverter.MainWindowVideoIndex
 
@@ -600,7 +599,7 @@ Partial Public Class MainWindow
 
                     Case Is <= RAWConverter.MainWindowVideoIndex
 
-                        If DataGridView1.CurrentRow.Index = RAWConverter.MainWindowVideoIndex Then
+                        If e.RowIndex = RAWConverter.MainWindowVideoIndex Then
 
                             RAWConverter.Clear()
                             RAWConverter.Hide()

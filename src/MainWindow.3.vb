@@ -26,39 +26,41 @@ Partial Public Class MainWindow
     ''' D:\clips\a_DALRITEC_ProRes422.mov. Presets without a case leave EncodedFile as it was.
     ''' </summary>
     Public Function SetDefaultDestinationFile(ByVal Video As Video)
+        ' Only the extension at the end is cut, so a folder name holding the same text stays.
+        Dim Stem As String = Video.File.ToString.Substring(0, Video.File.ToString.Length - IO.Path.GetExtension(Video.File).Length)
         Select Case Video.Preset 'SET DEFAULT OUTPUT FILE DESTINATION & FILENAME
             Case Preset.As_Original
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_ASORIG" & Video.Extension)
+                Video.EncodedFile = Stem & "_DALRITEC_ASORIG" & Video.Extension
             Case Preset.RAW_VIDEO
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_RAW_VIDEO.avi")
+                Video.EncodedFile = Stem & "_DALRITEC_RAW_VIDEO.avi"
             Case Preset.Apple_ProRes_422
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_ProRes422.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_ProRes422.mov"
             Case Preset.Avid_DNxHD_220M
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_DNxHD_220M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_220M.mov"
             Case Preset.Avid_DNxHD_175M
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_DNxHD_175M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_175M.mov"
             Case Preset.Avid_DNxHD_145M
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_DNxHD_145M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_145M.mov"
             Case Preset.Avid_DNxHD_100M
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_DNxHD_100M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_100M.mov"
             Case Preset.Avid_DNxHD_90M
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_DNxHD_90M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_90M.mov"
             Case Preset.Avid_DNxHD_60M
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_DNxHD_60M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_60M.mov"
             Case Preset.Avid_DNxHD_36M
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_DALRITEC_DNxHD_36M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_36M.mov"
             Case Preset.XDCAM_HD_50M
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_XDCAM_HD_50M.mxf")
+                Video.EncodedFile = Stem & "_XDCAM_HD_50M.mxf"
             Case Preset.H264_H444
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_H264_H444.mp4")
+                Video.EncodedFile = Stem & "_H264_H444.mp4"
             Case Preset.H264_H422
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_H264_H422.mp4")
+                Video.EncodedFile = Stem & "_H264_H422.mp4"
             Case Preset.H264_BASE
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_H264_BASE.mp4")
+                Video.EncodedFile = Stem & "_H264_BASE.mp4"
             Case Preset.H264_HQ
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_H264_HQ.mp4")
+                Video.EncodedFile = Stem & "_H264_HQ.mp4"
             Case Preset.H264_PROXY
-                Video.EncodedFile = Video.File.ToString.Replace(IO.Path.GetExtension(Video.File), "_H264_PROXY.mp4")
+                Video.EncodedFile = Stem & "_H264_PROXY.mp4"
         End Select
 
 
@@ -386,6 +388,8 @@ Partial Public Class MainWindow
 
     Private Sub Framestart_ValueChanged(sender As Object, e As EventArgs) Handles FrameStart.ValueChanged
         HScrollBar1.Value = FrameStart.Value
+        HScrollBar2.Minimum = HScrollBar1.Value + 1
+        FrameEnd.Minimum = HScrollBar1.Value + 1
         Videos(DataGridView1.CurrentRow.Index).EncodingStartAt = HScrollBar1.Value
         LblTimeStart.Text = "( " & Util.SecondsToTime(HScrollBar1.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
         TIThumbnail.Enabled = False
@@ -492,8 +496,11 @@ Partial Public Class MainWindow
     Public Function CFToDpx()
         Dim cfConverter As cf = New cf
         CFToDpxCompleted = 1
-        cfConverter.ConvertCFToDpx(CFFile, CFFilename, CPUCores.Value)
-        CFToDpxCompleted = 2
+        Try
+            cfConverter.ConvertCFToDpx(CFFile, CFFilename, CPUCores.Value)
+        Finally
+            CFToDpxCompleted = 2 ' also when the conversion throws, so CFpre's wait ends
+        End Try
 
     End Function
 
@@ -542,10 +549,10 @@ Partial Public Class MainWindow
         CFFile = VIDEO.File
         CFFilename = VIDEO.Filename.ToString.Replace(VIDEO.Extension, "")
 
+        CFToDpxCompleted = 1
         Dim adelegateConvert = New Action(AddressOf CFToDpx)
         adelegateConvert.BeginInvoke(Nothing, Nothing)
 
-        CFToDpxCompleted = 1
         EncodingToFromCF = True
         Dim x As Integer = 1
         ' This is the same placeholder progress as for RED stills. The loop ends only when CFToDpx

@@ -57,7 +57,7 @@ Public Class Presets
     Inherits CollectionBase
     Implements IEnumerator(Of Preset), IEnumerable(Of Preset)
 
-    Private curIndex As Integer
+    Private curIndex As Integer = -1
     Private curPreset As Preset = Nothing
 
     ''' <summary>
@@ -96,13 +96,12 @@ Public Class Presets
     End Property
 
     ''' <summary>
-    ''' The index is raised before it is read. curIndex starts at 0, so without Reset the first call
-    ''' lands on index 1 and skips the first preset. After the end, Current still returns the last
-    ''' preset.
+    ''' The index is raised before it is read. curIndex starts at -1, so the first call lands on
+    ''' index 0. After the end, Current still returns the last preset.
     ''' </summary>
     Public Function MoveNext() As Boolean Implements System.Collections.IEnumerator.MoveNext
         curIndex += 1
-        If curIndex = Me.Count Then
+        If curIndex >= Me.Count Then
             Return False
         Else
             Me.curPreset = CType(List(curIndex), Preset)

@@ -45,7 +45,7 @@ Public Class Resolution
         Dim fResolution As String = ""
         Dim start As Integer = Str.IndexOf("__") + "__".Length
 
-        If start <= 0 Then
+        If start < "__".Length Then
             start = Str.IndexOf(":") + ":".Length
         End If
         Counter = Str.Count - 1
@@ -84,9 +84,7 @@ Public Class Resolution
 
 
     Public Sub New(ByVal res As eResolution)
-        ' Remove(0, 1) drops the first character of the enum name, so "UMD__480x272" becomes
-        ' "MD__480x272". The part after "__" is unchanged.
-        Me.f = res.ToString.Remove(0, 1)
+        Me.f = res.ToString
     End Sub
 End Class
 

@@ -60,16 +60,13 @@ Namespace PresentationControls
 
         ''' <summary>
         ''' Picking an item toggles its check. Listeners of SelectionChangeCommitted see the picked
-        ''' index; SelectedIndexChanged is raised again once the check has changed.
+        ''' index and the checks with this pick; SelectedIndexChanged is raised again after them.
         ''' </summary>
         Protected Overrides Sub OnSelectionChangeCommitted(e As EventArgs)
             Dim picked As Integer = SelectedIndex
+            If picked >= 0 Then CheckBoxItems(picked).Checked = Not CheckBoxItems(picked).Checked
             MyBase.OnSelectionChangeCommitted(e)
-            If picked >= 0 Then
-                Dim item As CheckBoxComboBoxItem = CheckBoxItems(picked)
-                item.Checked = Not item.Checked
-                MyBase.OnSelectedIndexChanged(EventArgs.Empty)
-            End If
+            If picked >= 0 Then MyBase.OnSelectedIndexChanged(EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub OnDropDownClosed(e As EventArgs)

@@ -126,6 +126,15 @@ Public Class ControlsTests
                  Assert.Equal(Clip.Replace(".mp4", "_DALRITEC_RAW_VIDEO.avi"), window.Videos(0).EncodedFile)
                  Assert.Equal("RAW_VIDEO", window.LblPreset.Text)
                  Assert.Equal({"H264_BASE", "RAW_VIDEO"}, CStr(window.DataGridView1.Rows(0).Cells("cOutputs").Value).Split(";"c).Select(Function(name) name.Trim()))
+                 Dim chosen As Dalritec.Presets = window.Videos(0).OutputPresets
+                 Assert.Equal({"H264_BASE", "RAW_VIDEO"}, Enumerable.Range(0, chosen.Count).Select(Function(i) chosen(i).Name.ToString()))
+
+                 ' A cell without a value opens with the first preset alone checked.
+                 window.DataGridView1.Rows(0).Cells("cOutputs").Value = DBNull.Value
+                 window.DataGridView1.BeginEdit(True)
+                 combo = DirectCast(window.DataGridView1.EditingControl, PresentationControls.CheckBoxComboBox)
+                 Assert.Equal({0}, Enumerable.Range(0, combo.Items.Count).Where(Function(i) combo.CheckBoxItems(i).Checked))
+                 window.DataGridView1.CancelEdit()
              End Sub)
     End Sub
 

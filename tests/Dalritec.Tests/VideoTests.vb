@@ -6,15 +6,19 @@ Public Class VideoTests
     Public Sub AddingAVideoGivesARowWithItsDetails()
         ClearRows()
         Dim window As Dalritec.MainWindow = TheProgram.Main()
+        ' The clip's folder name holds its extension too; only the file's own name changes.
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetDirectoryName(Clip), "takes.mp4 folder")).FullName
+        Dim copy As String = Path.Combine(folder, "clip.mp4")
+        File.Copy(Clip, copy, True)
         OnUi(Sub()
                  window.CmbCommonPreset.SelectedIndex = Dalritec.MainWindow.Preset.H264_BASE
-                 window.AddVideoRowWithInfo(Clip)
+                 window.AddVideoRowWithInfo(copy)
                  Dim row As DataGridViewRow = window.DataGridView1.Rows(0)
                  Assert.Equal(1, window.DataGridView1.Rows.Count)
                  Assert.Equal("00:00:04", row.Cells("cDuration").Value)
                  Assert.Equal("25", CStr(row.Cells("cFramerate").Value))
                  Assert.StartsWith("320x240", CStr(row.Cells("cResolution").Value))
-                 Assert.Equal(Clip.Replace(".mp4", "_H264_BASE.mp4"), window.Videos(0).EncodedFile)
+                 Assert.Equal(Path.Combine(folder, "clip_H264_BASE.mp4"), window.Videos(0).EncodedFile)
                  Assert.Equal(SavedMatrix, window.Videos(0).ColormatrixIndex)
              End Sub)
     End Sub
@@ -51,7 +55,10 @@ Public Class VideoTests
                  window.ThumbnailStart.Image = Nothing
                  window.AddVideoRowWithInfo(Clip)
                  window.DataGridView1.CurrentCell = window.DataGridView1.Rows(0).Cells(1)
+                 window.FrameEnd.Value = 10
+                 ' A start typed past the end takes the end with it.
                  window.FrameStart.Value = 25
+                 Assert.Equal((26D, 26L), (window.FrameEnd.Value, CLng(window.Videos(0).EncodingEndAt)))
              End Sub)
         Assert.True(WaitFor(Function() window.ThumbnailStart.Image IsNot Nothing, 30))
         Assert.Equal(New Drawing.Size(320, 240), OnUi(Function() window.ThumbnailStart.Image.Size))
