@@ -132,7 +132,7 @@ Handles DataGridView1.CellClick
                 Videos(DataGridView1.CurrentRow.Index).RequestedCancel = True
             ElseIf Videos(DataGridView1.CurrentRow.Index).EncodingFinished Then
                 ' Opens the encoded file with the program Windows associates with its extension.
-                Process.Start(Videos(e.RowIndex).EncodedFile)
+                Process.Start(Videos(DataGridView1.CurrentRow.Index).EncodedFile)
             End If
         End If
 
@@ -197,31 +197,33 @@ Handles DataGridView1.CellClick
     End Sub
 
     Public Function SetDefaultDestinationFile(Video As Video)
+        ' Only the extension at the end is cut, so a folder name holding the same text stays.
+        Dim Stem As String = Video.File.ToString.Substring(0, Video.File.ToString.Length - Path.GetExtension(Video.File).Length)
         Select Case Video.Preset
             Case Preset.As_Original
-                ' Only the extension text is swapped, e.g. D:\clip.mxf with ProRes422 becomes
+                ' Only the extension is swapped, e.g. D:\clip.mxf with ProRes422 becomes
                 ' D:\clip_DALRITEC_ProRes422.mov; an unlisted preset leaves EncodedFile unchanged.
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ASORIG" & Video.Extension)
+                Video.EncodedFile = Stem & "_DALRITEC_ASORIG" & Video.Extension
             Case Preset.Apple_ProRes_4444
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes4444.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_ProRes4444.mov"
             Case Preset.Apple_ProRes_422_HQ
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes422HQ.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_ProRes422HQ.mov"
             Case Preset.Apple_ProRes_422
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes422.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_ProRes422.mov"
             Case Preset.Apple_ProRes_422_LT
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes422LT.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_ProRes422LT.mov"
             Case Preset.Apple_ProRes_422_Proxy
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_ProRes422Proxy.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_ProRes422Proxy.mov"
             Case Preset.Avid_DNxHD_220M
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_DNxHD_220M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_220M.mov"
             Case Preset.Avid_DNxHD_175M
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_DNxHD_180M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_180M.mov"
             Case Preset.Avid_DNxHD_90M
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_DNxHD_120M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_120M.mov"
             Case Preset.Avid_DNxHD_60M
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_DALRITEC_DNxHD_60M.mov")
+                Video.EncodedFile = Stem & "_DALRITEC_DNxHD_60M.mov"
             Case Preset.XDCAM_HD_50M
-                Video.EncodedFile = Video.File.ToString.Replace(Path.GetExtension(Video.File), "_XDCAM_HD_50M.mxf")
+                Video.EncodedFile = Stem & "_XDCAM_HD_50M.mxf"
             Case Else
         End Select
     End Function
@@ -413,6 +415,9 @@ Handles DataGridView1.CellClick
         ' NumericUpDown raises ValueChanged only when the value differs, so writing back the value
         ' the bar already has does not loop.
         HScrollBar1.Value = FrameStart.Value
+        HScrollBar2.Minimum = HScrollBar1.Value + 1
+        FrameEnd.Minimum = HScrollBar1.Value + 1
+        Videos(DataGridView1.CurrentRow.Index).EncodingStartAt = HScrollBar1.Value
         LblTimeStart.Text = "( " & Util.SecondsToTime(HScrollBar1.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
         TIThumbnail.Enabled = False
         TIThumbnail.Enabled = True
@@ -421,6 +426,7 @@ Handles DataGridView1.CellClick
     Private Sub FrameEnd_ValueChanged(sender As System.Object, e As System.EventArgs) Handles FrameEnd.ValueChanged
         HScrollBar2.Value = FrameEnd.Value
         LblTimeEnd.Text = "( " & Util.SecondsToTime(HScrollBar2.Value / CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)) & " )"
+        Videos(DataGridView1.CurrentRow.Index).EncodingEndAt = HScrollBar2.Value
         TIThumbnail.Enabled = False
         TIThumbnail.Enabled = True
     End Sub

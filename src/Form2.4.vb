@@ -76,7 +76,7 @@ Partial Public Class Form2
             Dim cHoraOrigen As String = " "
             Dim cHoraFin As String = " "
 
-            If v.EncodingStartAt > 0 Then cHoraOrigen = " -ss " & Util.SecondsToTime2Digit(Math.Round((HScrollBar1.Value / CInt(Videos(Me.DataGridView1.CurrentRow.Index).Framerate)), 2))
+            If v.EncodingStartAt > 0 Then cHoraOrigen = " -ss " & Util.SecondsToTime2Digit(Math.Round((v.EncodingStartAt / CInt(v.Framerate)), 2))
 
             EncodingCanceled = " -i """ & v.File & """"
 
@@ -92,13 +92,13 @@ Partial Public Class Form2
             EncodingCanceled = cHoraOrigen & EncodingCanceled & cHoraFin & " -threads " & CPUCores.Value.ToString() & " -y "
             ' Rates are compared as rounded integers, so going from 29.97 to 30 adds no -r.
             If CInt(v.Framerate) <> CInt(v.EncodingFramerate) Then
-                EncodingCanceled &= " -r " & v.EncodingFramerate
+                EncodingCanceled &= " -r " & v.EncodingFramerate.ToString(Globalization.CultureInfo.InvariantCulture)
             End If
 
             If v.EncodingVelocity <> 100 Then
                 ' Speed is a percentage: 200 gives setpts=0.5*PTS (half the duration) and
                 ' atempo=2, so audio keeps pace with video.
-                EncodingCanceled &= " -vf ""setpts=" & Math.Round(100 / Velocity.Value, 2).ToString.Replace(",", ".") & "*PTS"" -af ""atempo=" & Math.Round(Velocity.Value / 100, 1).ToString.Replace(",", ".") & """ "
+                EncodingCanceled &= " -vf ""setpts=" & Math.Round(100 / v.EncodingVelocity, 2).ToString.Replace(",", ".") & "*PTS"" -af ""atempo=" & Math.Round(v.EncodingVelocity / 100, 1).ToString.Replace(",", ".") & """ "
             End If
             Dim _Audio As String = ""
             Dim _Video As String = ""
@@ -122,7 +122,7 @@ Partial Public Class Form2
                 Case Preset.Apple_ProRes_422
                     info.Arguments &= " -vcodec prores -profile:v 2 " & _Audio & " """ & v.EncodedFile & """"
                 Case Preset.Apple_ProRes_422_LT
-                    info.Arguments &= " -vcodec prores -profile:v 1 -" & _Audio & " """ & v.EncodedFile & """"
+                    info.Arguments &= " -vcodec prores -profile:v 1 " & _Audio & " """ & v.EncodedFile & """"
                 Case Preset.Apple_ProRes_422_Proxy
                     info.Arguments &= " -vcodec prores -profile:v 0 " & _Audio & " """ & v.EncodedFile & """"
                 Case Preset.Avid_DNxHD_220M
@@ -132,13 +132,13 @@ Partial Public Class Form2
                     info.Arguments &= rez & " -vcodec dnxhd -b:v 175000k " & _Audio & " """ & v.EncodedFile & """"
                     info.FileName = _ffmpeg
                 Case Preset.Avid_DNxHD_90M
-                    info.Arguments &= rez & " -vcodec dnxhd -b:v 100000k -" & _Audio & " """ & v.EncodedFile & """"
+                    info.Arguments &= rez & " -vcodec dnxhd -b:v 100000k " & _Audio & " """ & v.EncodedFile & """"
                     info.FileName = _ffmpeg
                 Case Preset.Avid_DNxHD_60M
                     info.Arguments &= rez & " -vcodec dnxhd -b:v 60000k " & _Audio & " """ & v.EncodedFile & """"
                     info.FileName = _ffmpeg
                 Case Preset.XDCAM_HD_50M
-                    info.Arguments &= rez & " -r " & v.Framerate & " -flags +ildct+ilme -tff -target xdcamhd422 -acodec pcm_s24le -ar 48000 -ac 1 """ & v.EncodedFile & """"
+                    info.Arguments &= rez & " -r " & v.Framerate.ToString(Globalization.CultureInfo.InvariantCulture) & " -flags +ildct+ilme -tff -target xdcamhd422 -acodec pcm_s24le -ar 48000 -ac 1 """ & v.EncodedFile & """"
                     'mxf has to be real framerate, and interlaced
                     info.FileName = _ffmbc
             End Select
@@ -203,9 +203,9 @@ Partial Public Class Form2
                         Dim nowDt As DateTime = Now
                         ' Ticks are 100 ns, so dividing by 10000 gives milliseconds.
                         Dim MillisecondsPassed As Long = (nowDt.Ticks - iStartTime) / 10000
-                        Dim msPerFrame As Long = MillisecondsPassed / framesEncoded
+                        Dim msPerFrame As Long = MillisecondsPassed / Math.Max(framesEncoded, 1) ' no frame yet since the first line
 
-                        Dim TotalFrames As Integer = Util.TimeToSeconds(Videos(i).Duration) * Videos(i).Framerate
+                        Dim TotalFrames As Integer = v.NewDurationInSeconds * v.Framerate
                         Dim MsTotal As Long = TotalFrames * msPerFrame
                         ' Example: 250 total frames, 100 done and 40 ms per frame give 6000 ms,
                         ' which is 6 seconds remaining.
@@ -226,7 +226,6 @@ Partial Public Class Form2
                     Videos(i).Progress = 0
                     p.Kill()
                     Videos(i).Encoding = False
-                    Videos(i).RequestedCancel = False
                     Exit While
                 End If
 
@@ -240,6 +239,7 @@ Partial Public Class Form2
                 Videos(i).EncodingCompleteInSecs = tRes
                 Videos(i).EncodingFinished = True
             End If
+            Videos(i).RequestedCancel = False
             ' The stream has ended here. Waiting for exit before Close releases the process handle
             ' only after the encoder has quit.
             p.WaitForExit()
