@@ -51,7 +51,7 @@ Partial Public Class Form2
         End If
         My.Settings.Col1Width = DataGridView1.Columns(1).Width
 
-        My.Settings.LastPreset1 = CmbCommonPreset.SelectedItem
+        My.Settings.LastPreset1 = CmbCommonPreset.SelectedIndex
         My.Settings.Save()
 
 
