@@ -23,4 +23,25 @@ Public Class CineformTests
         Assert.InRange(DurationOf(clip.Replace(".avi", "_H264_BASE.mp4")), 1.95, 2.05)
     End Sub
 
+    <Fact>
+    Public Sub AConversionThatCannotStartEndsTheEncodeInsteadOfWaitingForever()
+        Dim window As Dalritec.MainWindow = TheProgram.Main()
+        Dim clip As String = MakeMedia("cineform-missing.avi", "-f lavfi -i testsrc=duration=1:size=160x120:rate=25 -c:v cfhd -pix_fmt yuv422p10le")
+        AddOnlyRow(window, clip)
+        Dim video As Dalritec.Video = OnUi(Function() window.Videos(0))
+        Dim converter As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "temp", "Dalritec", "dalritec_lib10.exe")
+        File.Move(converter, converter & ".away")
+        Try
+            OnUi(Sub()
+                     window.chkCineform.Checked = True
+                     window.DataGridView1.Rows(0).Cells("cOutputs").Value = "H264_BASE"
+                     window.BtnEncode.PerformClick()
+                 End Sub)
+            Assert.True(WaitFor(Function() video.EncodingFinished, 60))
+        Finally
+            File.Move(converter & ".away", converter)
+            OnUi(Sub() window.chkCineform.Checked = False)
+        End Try
+    End Sub
+
 End Class
