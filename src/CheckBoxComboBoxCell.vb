@@ -13,8 +13,6 @@ Public Class CheckBoxComboBoxCell
         ' place of this cell's editing control.
 
         Dim ctl As CheckBoxComboBoxEditingControl = DataGridView.EditingControl
-        Dim OutputsSeleccionados As List(Of String) = ctl.OutputsSeleccionados
-        Dim tmp As String = ""
 
         Try
 

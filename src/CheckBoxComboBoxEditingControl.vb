@@ -53,23 +53,23 @@ Friend Class CheckBoxComboBoxEditingControl
     End Property
 
     Public Function GetEditingControlFormattedValue(ByVal context As DataGridViewDataErrorContexts) As Object Implements IDataGridViewEditingControl.GetEditingControlFormattedValue
-        Dim strDigits As String = ""
+        Dim checkedPresets As String = ""
 
         For i As Integer = 0 To Me.Items.Count - 1
 
             If Me.CheckBoxItems(i).Checked Then
-                strDigits = strDigits & "; " & Me.Items(i).ToString
+                checkedPresets = checkedPresets & "; " & Me.Items(i).ToString
             End If
 
         Next
 
-        If Not strDigits = "" Then
+        If Not checkedPresets = "" Then
 
-            Me.Text = strDigits.Substring(2)
-            Return strDigits.Substring(2)
+            Me.Text = checkedPresets.Substring(2)
+            Return checkedPresets.Substring(2)
         Else
-            Me.Text = strDigits
-            Return strDigits
+            Me.Text = checkedPresets
+            Return checkedPresets
         End If
 
 

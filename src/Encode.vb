@@ -1,5 +1,4 @@
 Public Class Encode
-    Dim Util As New Util
     Private _ffmpeg As String = ""
     Private _ffmbc As String = ""
     Public SourceExtensionFiles As String = "avi,mp4,flv,asf,flac,vob,wmv,mts,m2ts,3gp,mov,m2v,m4a,3g2,mj2,mpg,mpeg"
@@ -175,8 +174,6 @@ Public Class Encode
                                     Color_Space = BackUp.Remove(Color_Space.IndexOf("("), (Color_Space.IndexOf(")") + 1) - Color_Space.IndexOf("("))
                                     BackUp = Color_Space
                                 Catch ex As Exception
-                                    Dim err As String = ex.Message
-                                    Dim Result As Boolean = True
                                 End Try
                             End If
                         Next
@@ -199,7 +196,6 @@ Public Class Encode
                                 Else
                                     Video.ResolutionH = Video.Resolution.ToString.Substring(b + 1)
                                 End If
-                                Dim a As String = ""
 
                             Catch ex As Exception
                             End Try
@@ -211,7 +207,6 @@ Public Class Encode
                         Dim framerate_pos As Integer
                         framerate_pos = st.IndexOf("frame rate: ")
                         Video.Framerate = st.Substring(framerate_pos + "frame rate: ".Length).Split(" ")(0)
-                        Dim b As String = ""
                     End If
                     ' This check comes after the "frame rate:" check, so on a line holding both,
                     ' the tbr value is the one kept.
@@ -222,7 +217,6 @@ Public Class Encode
                         ' The text after the last ", " up to "tbr" is parsed with the invariant
                         ' culture, so "29.97 tbr" gives 29.97 whatever the system locale.
                         Video.Framerate = Double.Parse(strtbr.Substring(strtbr.LastIndexOf(",") + 2).Replace("tbr", ""), Globalization.CultureInfo.InvariantCulture)
-                        Dim a As String = ""
                     End If
                 End While
                 Dim file As System.IO.FileInfo

@@ -18,7 +18,7 @@ Imports PresentationControls
 Partial Public Class MainWindow
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainWindow_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         des.Key = hashmd5.ComputeHash(New UnicodeEncoding().GetBytes(myKey))
         des.Mode = CipherMode.ECB
@@ -150,15 +150,15 @@ Partial Public Class MainWindow
 
 
         DataGridView1.Columns.RemoveAt(8)
-        Dim commentColumn = New CheckBoxComboBoxColumn()
-        commentColumn.HeaderText = "OUTPUT/S"
-        commentColumn.Name = "cOutputs"
-        commentColumn.Width = My.Settings.ColOutputsWidth
-        DataGridView1.Columns.Insert(8, commentColumn)
+        Dim outputsColumn = New CheckBoxComboBoxColumn()
+        outputsColumn.HeaderText = "OUTPUT/S"
+        outputsColumn.Name = "cOutputs"
+        outputsColumn.Width = My.Settings.ColOutputsWidth
+        DataGridView1.Columns.Insert(8, outputsColumn)
 
 
-        Dim colCalandar As New CalendarColumn
-        DataGridView1.Columns.Add(colCalandar)
+        Dim calendarColumn As New CalendarColumn
+        DataGridView1.Columns.Add(calendarColumn)
 
         ' Under Mono the menu strip and the details panel lie above the title buttons.
         tbMinimize.BringToFront()
@@ -236,7 +236,7 @@ Partial Public Class MainWindow
         Else
             Me.WindowState = FormWindowState.Normal
         End If
-        Form1_Resize(sender, e)
+        MainWindow_Resize(sender, e)
     End Sub
 
     Private Sub DataGridView1_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles DataGridView1.ColumnWidthChanged
@@ -264,7 +264,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
+    Private Sub MainWindow_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
         tbClose.Left = (Me.Width - tbClose.Width - 20)
         tbMaximize.Left = Me.Width - tbClose.Width - 20 - tbMaximize.Width - 5
         tbMinimize.Left = Me.Width - tbClose.Width - 20 - tbMaximize.Width - 5 - tbMinimize.Width - 5
@@ -304,8 +304,8 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub picBar_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picBar.MouseMove
-        xx = Left + (e.X - MoveX)
-        yy = Top + (e.Y - MoveY)
+        DragLeft = Left + (e.X - MoveX)
+        DragTop = Top + (e.Y - MoveY)
     End Sub
 
     Private Sub picBar_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picBar.MouseUp
@@ -315,14 +315,14 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub tiForm_Tick(sender As Object, e As System.EventArgs) Handles tiForm.Tick
-        Left = xx
-        Top = yy
+        Left = DragLeft
+        Top = DragTop
     End Sub
     Public Sub SyncForm()
-        alx = Location.X
-        aly = Location.Y
-        clx = Cursor.Position.X
-        cly = Cursor.Position.Y
+        SyncedLeft = Location.X
+        SyncedTop = Location.Y
+        SyncedCursorX = Cursor.Position.X
+        SyncedCursorY = Cursor.Position.Y
     End Sub
     Private Sub AddToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles AddToolStripMenuItem.Click
 
@@ -334,7 +334,7 @@ Partial Public Class MainWindow
             For Each FileName In OpenFileDialog1.FileNames
 
                 Dim Infos As New System.IO.FileInfo(FileName)
-                If (Encode.SourceExtensionFiles.ToLower.ToString.Split(","c).Contains(Infos.Extension.ToLower.Replace(".", ""))) Then
+                If (Encode.SourceExtensionFiles.ToLower.Split(","c).Contains(Infos.Extension.ToLower.Replace(".", ""))) Then
 
                     AddVideoRowWithInfo(FileName)
 
@@ -427,8 +427,8 @@ Partial Public Class MainWindow
 
         End If
 
-        My.Settings.Col1Width = CInt(DataGridView1.Columns(1).Width)
-        My.Settings.ColOutputsWidth = CInt(DataGridView1.Columns(8).Width)
+        My.Settings.Col1Width = DataGridView1.Columns(1).Width
+        My.Settings.ColOutputsWidth = DataGridView1.Columns(8).Width
         My.Settings.LastPreset1 = CmbCommonPreset.SelectedIndex
 
         My.Settings.chkCineform = CStr(chkCineform.Checked)
@@ -469,19 +469,7 @@ Partial Public Class MainWindow
             Dim OutputPresets As New Presets
 
             For ii As Integer = 0 To ComboBox.Items.Count - 1
-                Dim cboOutputformat = ComboBox.Items(ii).ToString
-
-
-                If CType(ComboBox, CheckBoxComboBox).CheckBoxItems(ii).Checked Then OutputPresets.Add(New Dalritec.Preset(cboOutputformat))
-
-                For iii As Integer = 0 To Videos(DataGridView1.CurrentRow.Index).OutputResolutions.Count - 1
-
-
-                Next
-
-
-
-
+                If CType(ComboBox, CheckBoxComboBox).CheckBoxItems(ii).Checked Then OutputPresets.Add(New Dalritec.Preset(ComboBox.Items(ii).ToString))
             Next
 
             Videos(DataGridView1.CurrentRow.Index).OutputPresets = OutputPresets
@@ -566,7 +554,7 @@ Partial Public Class MainWindow
         For Each FileName In files
 
             Dim Infos As New System.IO.FileInfo(FileName)
-            If (Encode.SourceExtensionFiles.ToString.Split(","c).Contains(Infos.Extension.ToLower.Replace(".", ""))) Then
+            If (Encode.SourceExtensionFiles.Split(","c).Contains(Infos.Extension.ToLower.Replace(".", ""))) Then
 
                 AddVideoRowWithInfo(FileName)
             End If
@@ -641,7 +629,7 @@ Partial Public Class MainWindow
 
                             For iii As Integer = 0 To CmbResolutions.CheckBoxItems.Count() - 1
 
-                                If Resolution.getResolutionFromStr(CmbResolutions.Items(iii).ToString()).ToString.ToLower.Equals(Videos(DataGridView1.CurrentRow.Index).OutputResolutions(ii).f) Then
+                                If Resolution.getResolutionFromStr(CmbResolutions.Items(iii).ToString()).ToString.ToLower.Equals(Videos(DataGridView1.CurrentRow.Index).OutputResolutions(ii).Resolution) Then
                                     CmbResolutions.CheckBoxItems(iii).Checked = True
                                 End If
 

@@ -14,18 +14,12 @@ Imports System.Threading.Thread
 Partial Public Class MainWindow
     Inherits Form
 
-#Region "privates"
-    '**********************
-    '**********************
-#End Region
-
-
     ''' <summary>
     ''' Builds the output path from the source path by replacing the extension text with a preset
     ''' suffix and container, e.g. D:\clips\a.mov with Apple_ProRes_422 gives
     ''' D:\clips\a_DALRITEC_ProRes422.mov. Presets without a case leave EncodedFile as it was.
     ''' </summary>
-    Public Function SetDefaultDestinationFile(ByVal Video As Video)
+    Public Sub SetDefaultDestinationFile(ByVal Video As Video)
         ' Only the extension at the end is cut, so a folder name holding the same text stays.
         Dim Stem As String = Video.File.ToString.Substring(0, Video.File.ToString.Length - IO.Path.GetExtension(Video.File).Length)
         Select Case Video.Preset 'SET DEFAULT OUTPUT FILE DESTINATION & FILENAME
@@ -68,7 +62,7 @@ Partial Public Class MainWindow
             TxtDestinationFile.Text = Video.EncodedFile
         Catch ex As Exception
         End Try
-    End Function
+    End Sub
 
     ''' <summary>
     ''' A video that is invalid, or wider than 1920 on a non-premium setting, adds no row and no
@@ -115,7 +109,6 @@ Partial Public Class MainWindow
             Row.Cells(9).Value = 0
 
         Catch ex As Exception
-            Dim mena As String = ""
         End Try
 
         DataGridView1.Rows.Add(Row)
@@ -124,7 +117,7 @@ Partial Public Class MainWindow
         ' match the Preset values.
         Video.Preset = CmbCommonPreset.SelectedIndex
         SetDefaultDestinationFile(Video)
-        Video.ColormatrixIndex = ColormatrixIndex ' the saved default, read in Form1_Load
+        Video.ColormatrixIndex = ColormatrixIndex ' the saved default, read in MainWindow_Load
 
         Videos.Add(Video)
         EnableEditVideoOptions()
@@ -183,7 +176,7 @@ Partial Public Class MainWindow
 
 
         For i As Integer = 0 To DataGridView1.Rows.Count - 1
-            TryCast(DataGridView1.Rows(i).Cells("cProgres"), DataGridViewPercentageCell).Value = Videos(i).Progress
+            DataGridView1.Rows(i).Cells("cProgres").Value = Videos(i).Progress
 
             If Videos(i).Encoding AndAlso Videos(i).Progress < 100 Then
                 ProgressEnded = False
@@ -197,7 +190,7 @@ Partial Public Class MainWindow
             '**************************************** finito 
             If Videos(i).EncodingCompleteInSecs > 0 Or Videos(i).EncodingFinished Then
                 DataGridView1.Item(10, i).Value = "PLAY"
-                TryCast(DataGridView1.Rows(i).Cells("cProgres"), DataGridViewPercentageCell).Value = 100
+                DataGridView1.Rows(i).Cells("cProgres").Value = 100
             End If
         Next
 
@@ -265,15 +258,13 @@ Partial Public Class MainWindow
 
     Private Sub BtnSelectAll_Click(sender As Object, e As EventArgs) Handles BtnSelectAll.Click
         For ii As Short = 0 To DataGridView1.Rows.Count - 1
-            Dim c As DataGridViewCheckBoxCell = DataGridView1.Rows(ii).Cells("cEncode")
-            c.Value = True
+            DataGridView1.Rows(ii).Cells("cEncode").Value = True
         Next
     End Sub
 
     Private Sub BtnUnselect_Click(sender As Object, e As EventArgs) Handles BtnUnselect.Click
         For ii As Short = 0 To DataGridView1.Rows.Count - 1
-            Dim c As DataGridViewCheckBoxCell = DataGridView1.Rows(ii).Cells("cEncode")
-            c.Value = False
+            DataGridView1.Rows(ii).Cells("cEncode").Value = False
         Next
     End Sub
 
@@ -304,7 +295,7 @@ Partial Public Class MainWindow
 
             PnlOutput.Visible = True
             PnlPresetFpsVelocity.Enabled = True
-            Form1_Resize(Nothing, Nothing)
+            MainWindow_Resize(Nothing, Nothing)
             Label22.Enabled = True
             Label12.Enabled = True
 
@@ -449,7 +440,7 @@ Partial Public Class MainWindow
         Dim stillsFolder As DirectoryInfo = New DirectoryInfo(myLocalAppDataFolder & "\temp\Dalritec\redstills\")
         ' Every file in the stills folder becomes one frame of the sequence.
         For Each stillFile In stillsFolder.GetFiles()
-            Call AddREDVideoRowWithInfo(stillFile.FullName)
+            Call AddREDStill(stillFile.FullName)
         Next
 
         PreparaREDVideo()
@@ -460,12 +451,9 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Public Sub AddREDVideoRowWithInfo(ByVal File As String) '-->> ADDS ROWS TO DATAGRID WITH ALL INFO AND SPECS FROM VIDEO FILE (READ BY MEDIAINFO)
+    Public Sub AddREDStill(ByVal File As String)
 
-
-        Dim RAWFile As RAWFile = New RAWFile(File)
-
-        RedVideo.RAWFiles.Add(RAWFile)
+        RedVideo.RAWFiles.Add(New RAWFile(File))
 
     End Sub
 
@@ -493,7 +481,7 @@ Partial Public Class MainWindow
     ''' Runs on a worker thread started by CFpre. The flag goes to 2 only after the conversion call
     ''' returns.
     ''' </summary>
-    Public Function CFToDpx()
+    Public Sub CFToDpx()
         Dim cfConverter As cf = New cf
         CFToDpxCompleted = 1
         Try
@@ -502,14 +490,11 @@ Partial Public Class MainWindow
             CFToDpxCompleted = 2 ' also when the conversion throws, so CFpre's wait ends
         End Try
 
-    End Function
+    End Sub
 
-    Public Sub AddCFVideoRowWithInfo(ByVal File As String) '-->> ADDS ROWS TO DATAGRID WITH ALL INFO AND SPECS FROM VIDEO FILE (READ BY MEDIAINFO)
+    Public Sub AddCFFrame(ByVal File As String)
 
-
-        Dim RAWFile As RAWFile = New RAWFile(File)
-
-        CFVideo.RAWFiles.Add(RAWFile)
+        CFVideo.RAWFiles.Add(New RAWFile(File))
 
     End Sub
 
@@ -576,7 +561,7 @@ Partial Public Class MainWindow
         Dim framesFolder As DirectoryInfo = New DirectoryInfo(myLocalAppDataFolder & "\temp\Dalritec\cf\")
         ' Every file in the cf folder becomes one frame of the sequence.
         For Each frameFile In framesFolder.GetFiles().OrderBy(Function(f) f.Name) ' in name order, as on Windows
-            Call AddCFVideoRowWithInfo(frameFile.FullName)
+            Call AddCFFrame(frameFile.FullName)
         Next
 
         PreparaCFVideo(VIDEO)

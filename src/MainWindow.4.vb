@@ -31,7 +31,7 @@ Partial Public Class MainWindow
     End Enum
 
     ''' <summary>
-    ''' The bundled RAW decoder, written beside the converter by Form1_Load and run by
+    ''' The bundled RAW decoder, written beside the converter by MainWindow_Load and run by
     ''' RAWConverter's workers (Shared, since each thread has its own default form instances).
     ''' </summary>
     Public Shared _dcraw As String = ""
@@ -199,49 +199,49 @@ Partial Public Class MainWindow
         If filters.Count > 0 Then args &= " -vf """ & String.Join(",", filters) & """" & audioFilter
 
         ' Streams are copied only at normal speed, because the speed filters need re-encoding.
-        Dim _Audio As String = If(v.EncodingVelocity = 100, " -acodec copy ", "")
-        Dim _Video As String = If(filters.Count = 0, " -c:v copy ", "")
+        Dim audioCopy As String = If(v.EncodingVelocity = 100, " -acodec copy ", "")
+        Dim videoCopy As String = If(filters.Count = 0, " -c:v copy ", "")
 
         ' DNxHD and XDCAM take 1920x1080 or 1280x720 only; other sizes are scaled to the nearer.
-        Dim rez As String = ""
+        Dim frameSize As String = ""
         If Not {"1920x1080", "1280x720"}.Contains(v.ResolutionW & "x" & v.ResolutionH) Then
-            rez = If(v.ResolutionH < 720, " -s 1280x720", " -s 1920x1080")
+            frameSize = If(v.ResolutionH < 720, " -s 1280x720", " -s 1920x1080")
         End If
 
         Select Case v.Preset
             Case Preset.As_Original
-                args &= _Video & _Audio
+                args &= videoCopy & audioCopy
             Case Preset.Apple_ProRes_4444
-                args &= " -vcodec prores  -pix_fmt yuv444p10 " & _Audio
+                args &= " -vcodec prores  -pix_fmt yuv444p10 " & audioCopy
                 info.FileName = _ffmbc
             Case Preset.Apple_ProRes_422
-                args &= " -vcodec prores -profile:v 2 " & _Audio
+                args &= " -vcodec prores -profile:v 2 " & audioCopy
             Case Preset.Avid_DNxHD_220M, Preset.Avid_DNxHD_175M, Preset.Avid_DNxHD_145M, Preset.Avid_DNxHD_100M, Preset.Avid_DNxHD_90M, Preset.Avid_DNxHD_60M, Preset.Avid_DNxHD_36M
                 ' The bit rate is in the preset's name, e.g. Avid_DNxHD_145M gives 145000k.
                 Dim mbps As String = v.Preset.ToString.Replace("Avid_DNxHD_", "").Replace("M", "")
-                args &= rez & " -vcodec dnxhd -pix_fmt yuv422p -b:v " & mbps & "000k " & _Audio
+                args &= frameSize & " -vcodec dnxhd -pix_fmt yuv422p -b:v " & mbps & "000k " & audioCopy
             Case Preset.XDCAM_HD_50M
                 ' MXF has to be the real frame rate, and interlaced.
-                args &= rez & " -r " & v.Framerate.ToString(Globalization.CultureInfo.InvariantCulture) & " -flags +ildct+ilme -tff -target xdcamhd422 -acodec pcm_s24le -ar 48000 -ac 1 "
+                args &= frameSize & " -r " & v.Framerate.ToString(Globalization.CultureInfo.InvariantCulture) & " -flags +ildct+ilme -tff -target xdcamhd422 -acodec pcm_s24le -ar 48000 -ac 1 "
                 info.FileName = _ffmbc
             Case Preset.H264_H444
-                args &= " -vcodec libx264 -profile:v high444 -pix_fmt yuv444p " & _Audio
+                args &= " -vcodec libx264 -profile:v high444 -pix_fmt yuv444p " & audioCopy
             Case Preset.H264_H422
-                args &= " -vcodec libx264 -profile:v high422 -pix_fmt yuv422p " & _Audio
+                args &= " -vcodec libx264 -profile:v high422 -pix_fmt yuv422p " & audioCopy
             Case Preset.H264_HQ
-                args &= " -vcodec libx264 -profile:v high -pix_fmt yuv420p -crf 18 " & _Audio
+                args &= " -vcodec libx264 -profile:v high -pix_fmt yuv420p -crf 18 " & audioCopy
             Case Preset.H264_BASE
-                args &= " -vcodec libx264 -profile:v baseline -pix_fmt yuv420p " & _Audio
+                args &= " -vcodec libx264 -profile:v baseline -pix_fmt yuv420p " & audioCopy
             Case Preset.H264_PROXY
-                args &= " -vcodec libx264 -profile:v baseline -pix_fmt yuv420p -b:v 800k " & _Audio
+                args &= " -vcodec libx264 -profile:v baseline -pix_fmt yuv420p -b:v 800k " & audioCopy
             Case Preset.RAW_VIDEO
-                args &= " -vcodec rawvideo " & _Audio
+                args &= " -vcodec rawvideo " & audioCopy
             Case Preset.H265_HEVC_HQ
-                args &= " -vcodec libx265 -crf 18 " & _Audio
+                args &= " -vcodec libx265 -crf 18 " & audioCopy
             Case Preset.H265_HEVC_RQ
-                args &= " -vcodec libx265 -crf 23 " & _Audio
+                args &= " -vcodec libx265 -crf 23 " & audioCopy
             Case Preset.H265_HEVC_SQ
-                args &= " -vcodec libx265 -crf 28 " & _Audio
+                args &= " -vcodec libx265 -crf 28 " & audioCopy
         End Select
 
         info.Arguments = args & " """ & v.EncodedFile & """"
@@ -261,16 +261,16 @@ Partial Public Class MainWindow
         Dim totalFrames As Double = If(v.IsRawSequence, v.RAWFiles.Count, v.NewDurationInSeconds * v.Framerate)
         Dim p As Process = Process.Start(info)
         Dim sErr As StreamReader = p.StandardError
-        Dim reading As Boolean = True
+        Dim nothingRead As Boolean = True
         Dim started As Nullable(Of DateTime)
         Dim startFrames As Integer = 0
 
         While Not sErr.EndOfStream
-            reading = False
-            Dim S As String = sErr.ReadLine()
-            If S.ToLower().Contains("frame=") AndAlso S.Contains("fps") AndAlso totalFrames > 0 Then
-                S = S.Replace(" ", "")
-                Dim frameText As String = S.Substring(S.IndexOf("frame=") + "frame=".Length)
+            nothingRead = False
+            Dim line As String = sErr.ReadLine()
+            If line.ToLower().Contains("frame=") AndAlso line.Contains("fps") AndAlso totalFrames > 0 Then
+                line = line.Replace(" ", "")
+                Dim frameText As String = line.Substring(line.IndexOf("frame=") + "frame=".Length)
                 Dim frames As Integer = CInt(frameText.Substring(0, frameText.IndexOf("fps")))
 
                 v.Progress = Math.Min(100, CInt(frames * 100 / totalFrames))
@@ -295,7 +295,7 @@ Partial Public Class MainWindow
                 Return False
             End If
         End While
-        If reading Then
+        If nothingRead Then
             If v.CannotConvertToPreset Is Nothing Then v.CannotConvertToPreset = New List(Of Preset)
             v.CannotConvertToPreset.Add(v.Preset)
         End If
@@ -408,7 +408,7 @@ Partial Public Class MainWindow
         Dim chosen As New Resolutions
         For i As Integer = 0 To CmbResolutions.CheckBoxItems.Count - 1
             If CmbResolutions.CheckBoxItems(i).Checked Then
-                chosen.Add(New Resolution(Nothing) With {.f = Resolution.getResolutionFromStr(CmbResolutions.Items(i).ToString()).ToLower})
+                chosen.Add(New Resolution(Nothing) With {.Resolution = Resolution.getResolutionFromStr(CmbResolutions.Items(i).ToString()).ToLower})
             End If
         Next
         Videos(DataGridView1.CurrentRow.Index).OutputResolutions = chosen

@@ -177,12 +177,12 @@ Partial Public Class MainWindow
     Private divx265process As New ProcessStartInfo
     Private h265executed As Boolean = False
 
-    Private alx As Integer
-    Private clx As Integer
-    Private aly As Integer
-    Private cly As Integer
-    Private xx As Integer
-    Private yy As Integer
+    Private SyncedLeft As Integer
+    Private SyncedCursorX As Integer
+    Private SyncedTop As Integer
+    Private SyncedCursorY As Integer
+    Private DragLeft As Integer
+    Private DragTop As Integer
     Private SomeRowIsSelected As Boolean = False
 
     ''' <summary>

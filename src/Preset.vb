@@ -182,8 +182,6 @@ Public Class Preset
     ''' </summary>
     Public Sub New(ByVal Name As ePresetName)
         Me.Name = Name
-        Me.Resolutions = Resolutions
-        Me.Mbps = Mbps
     End Sub
 
     ''' <summary>

@@ -65,7 +65,7 @@ Public Class Resolution
         Return fResolution
     End Function
 
-    Public Property f() As String
+    Public Property Resolution() As String
         Get
             Return _Resolution
         End Get
@@ -84,7 +84,7 @@ Public Class Resolution
 
 
     Public Sub New(ByVal res As eResolution)
-        Me.f = res.ToString
+        Me.Resolution = res.ToString
     End Sub
 End Class
 

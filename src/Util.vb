@@ -32,15 +32,13 @@ Public Class Util
     Public Shared Function SecondsToTime(ByVal _Seconds As Double) As String
         Dim ts As TimeSpan = TimeSpan.FromSeconds(_Seconds)
         ' Hours drops whole days, so 90000 seconds gives "01:00:00".
-        Dim ret As String = ts.Hours.ToString.PadLeft(2, "0") & ":" & ts.Minutes.ToString.PadLeft(2, "0") & ":" & ts.Seconds.ToString.PadLeft(2, "0")
-        Return ret
+        Return ts.Hours.ToString.PadLeft(2, "0") & ":" & ts.Minutes.ToString.PadLeft(2, "0") & ":" & ts.Seconds.ToString.PadLeft(2, "0")
     End Function
 
     Public Shared Function SecondsToTime2Digit(ByVal _Seconds As Double) As String
         Dim ts As TimeSpan = TimeSpan.FromSeconds(_Seconds)
         ' Integer division truncates to hundredths: 1237 ms gives ".23".
-        Dim ret As String = ts.Hours.ToString.PadLeft(2, "0") & ":" & ts.Minutes.ToString.PadLeft(2, "0") & ":" & ts.Seconds.ToString.PadLeft(2, "0") & "." + CStr(ts.Milliseconds \ 10).PadLeft(2, "0")
-        Return ret
+        Return ts.Hours.ToString.PadLeft(2, "0") & ":" & ts.Minutes.ToString.PadLeft(2, "0") & ":" & ts.Seconds.ToString.PadLeft(2, "0") & "." + CStr(ts.Milliseconds \ 10).PadLeft(2, "0")
     End Function
 
     Public Shared Function TimeToSeconds(ByVal strTime As String) As Integer

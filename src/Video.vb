@@ -8,7 +8,7 @@ Public Class Video
     Private _File As String
     Private _Filename As String
     Private _Extension As String
-    Private _Lenght As String
+    Private _Length As String
     Private _Resolution As String
     Private _ResolutionW As Short
     Private _ResolutionH As Short
@@ -118,12 +118,12 @@ Public Class Video
             _Extension = value
         End Set
     End Property
-    Public Property Lenght() As Object
+    Public Property Length() As Object
         Get
-            Return _Lenght
+            Return _Length
         End Get
         Set(ByVal value As Object)
-            _Lenght = value
+            _Length = value
         End Set
     End Property
     Public Property Resolution() As Object
