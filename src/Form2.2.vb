@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic.FileIO
 Partial Public Class Form2
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         My.Settings.AppExpired17 = False
         If Now.Year >= 2013 & Now.Month >= 6 Or Now.Year >= 2013 & Now.Month >= 6 Or My.Settings.AppExpired17 = True Then
             My.Settings.AppExpired17 = True
@@ -144,7 +144,7 @@ Partial Public Class Form2
             Me.WindowState = FormWindowState.Normal
         End If
         ' This lays the title bar buttons out again for the new window state.
-        Form1_Resize(sender, e)
+        Form2_Resize(sender, e)
     End Sub
 
     Private Sub DataGridView1_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles DataGridView1.ColumnWidthChanged
@@ -165,7 +165,7 @@ Partial Public Class Form2
         IsMouseOnGrid = False
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Form2_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Buttons are laid out right to left. For example, at width 800 with 30-pixel buttons,
         ' close sits at 750, maximize at 715 and minimize at 680.
         tbClose.Left = Me.Width - tbClose.Width - 20
@@ -199,7 +199,7 @@ Partial Public Class Form2
                 ' or spaces, for example "MOV, mp4" fails for " mp4". A file named "clip.MOV"
                 ' yields "mov". A file with no extension yields "" and matches only an empty
                 ' entry.
-                If Encode.SourceExtensionFiles.ToLower.ToString.Split(",").Contains(fileInfo.Extension.ToLower.Replace(".", "")) Then
+                If Encode.SourceExtensionFiles.ToLower.Split(",").Contains(fileInfo.Extension.ToLower.Replace(".", "")) Then
                     AddVideoRowWithInfo(path)
                 End If
             Next

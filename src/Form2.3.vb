@@ -6,20 +6,20 @@ Partial Public Class Form2
     Inherits System.Windows.Forms.Form
 
     Private Sub AddDirectoryToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AddDirectoryToolStripMenuItem.Click
-        Dim FBXS As FolderBrowserDialog = New FolderBrowserDialog
+        Dim folderBrowser As FolderBrowserDialog = New FolderBrowserDialog
         Dim basedir As String
         Dim thisdir As DirectoryInfo
         Dim filenames As FileInfo()
 
-        FBXS.RootFolder = System.Environment.SpecialFolder.MyComputer
-        If My.Settings.LastPathAdded <> "" Then FBXS.SelectedPath = My.Settings.LastPathAdded
+        folderBrowser.RootFolder = System.Environment.SpecialFolder.MyComputer
+        If My.Settings.LastPathAdded <> "" Then folderBrowser.SelectedPath = My.Settings.LastPathAdded
 
-        FBXS.Description = "Select the Source directory"
+        folderBrowser.Description = "Select the Source directory"
 
 
-        If FBXS.ShowDialog() = DialogResult.OK Then
-            basedir = FBXS.SelectedPath
-            My.Settings.LastPathAdded = FBXS.SelectedPath
+        If folderBrowser.ShowDialog() = DialogResult.OK Then
+            basedir = folderBrowser.SelectedPath
+            My.Settings.LastPathAdded = folderBrowser.SelectedPath
 
             thisdir = New DirectoryInfo(basedir)
 
@@ -166,11 +166,11 @@ Handles DataGridView1.CellClick
                 End Try
             End If
         Next
-        For Each MyFile As [Object] In allFiles
-            Dim Fle As New FileInfo(MyFile)
+        For Each MyFile As Object In allFiles
+            Dim fileInfo As New FileInfo(MyFile)
             ' The extension is compared exactly against the list, so case must match here, unlike
             ' the folder search.
-            If Encode.SourceExtensionFiles.ToString.Split(",").Contains(Fle.Extension.Replace(".", "")) Then AddVideoRowWithInfo(MyFile)
+            If Encode.SourceExtensionFiles.Split(",").Contains(fileInfo.Extension.Replace(".", "")) Then AddVideoRowWithInfo(MyFile)
         Next
         SelectFirstRowIfNone()
     End Sub
@@ -196,7 +196,7 @@ Handles DataGridView1.CellClick
         End If
     End Sub
 
-    Public Function SetDefaultDestinationFile(Video As Video)
+    Public Sub SetDefaultDestinationFile(Video As Video)
         ' Only the extension at the end is cut, so a folder name holding the same text stays.
         Dim Stem As String = Video.File.ToString.Substring(0, Video.File.ToString.Length - Path.GetExtension(Video.File).Length)
         Select Case Video.Preset
@@ -226,7 +226,7 @@ Handles DataGridView1.CellClick
                 Video.EncodedFile = Stem & "_XDCAM_HD_50M.mxf"
             Case Else
         End Select
-    End Function
+    End Sub
 
 
     Public Sub AddVideoRowWithInfo(File As String)
@@ -259,13 +259,13 @@ Handles DataGridView1.CellClick
             Dim Row As DataGridViewRow = DataGridView1.Rows(i)
             TryCast(Row.Cells("coutput"), DataGridViewComboBoxCell).Items.Clear()
             For j As Int16 = 0 To Preset.GetNames(GetType(Preset)).Count - 1
-                TryCast(Row.Cells("coutput"), DataGridViewComboBoxCell).Items.Add(CType(Me.Presets(j), Preset).ToString)
+                TryCast(Row.Cells("coutput"), DataGridViewComboBoxCell).Items.Add(Me.Presets(j).ToString)
             Next
             ' Column 10 is the button cell; tiProgress_Tick switches its text to "PLAY" once a
             ' video is done.
             Me.DataGridView1.Item(10, i).Value = "CANCEL"
         Next
-        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("cOutput").Value = CType(Me.Presets(CmbCommonPreset.SelectedIndex), Preset).ToString
+        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("cOutput").Value = Me.Presets(CmbCommonPreset.SelectedIndex).ToString
     End Sub
 
     Private Sub tiProgress_Tick(sender As System.Object, e As System.EventArgs) Handles tiProgress.Tick
@@ -273,7 +273,7 @@ Handles DataGridView1.CellClick
         Dim TotalComplete As Boolean = True
 
         For i As Integer = 0 To DataGridView1.Rows.Count - 1
-            TryCast(DataGridView1.Rows(i).Cells("cProgress"), DataGridViewPercentageCell).Value = Videos(i).Progress
+            DataGridView1.Rows(i).Cells("cProgress").Value = Videos(i).Progress
             If Videos(i).Encoding Then
                 If Videos(i).Progress < 100 Then TotalComplete = False
             End If
@@ -284,7 +284,7 @@ Handles DataGridView1.CellClick
             ' is forced to 100 because Progress may stop short of it.
             If Videos(i).EncodingCompleteInSecs > 0 Or Videos(i).EncodingFinished Then
                 DataGridView1.Item(10, i).Value = "PLAY"
-                TryCast(DataGridView1.Rows(i).Cells("cProgress"), DataGridViewPercentageCell).Value = 100
+                DataGridView1.Rows(i).Cells("cProgress").Value = 100
             End If
         Next
 
@@ -322,20 +322,20 @@ Handles DataGridView1.CellClick
         Next
         tiProgress.Enabled = True
         Dim ThreadEnc As Action = AddressOf EncodeVideo
-        ' Encode.Run runs on a thread-pool thread so the form stays responsive; the timer polls
-        ' the Video objects for progress instead of Run touching controls.
+        ' EncodeVideo runs on a thread-pool thread so the form stays responsive; the timer polls
+        ' the Video objects for progress instead of EncodeVideo touching controls.
         ThreadEnc.BeginInvoke(Nothing, Nothing)
     End Sub
 
     Private Sub BtnSelectAll_Click(sender As System.Object, e As System.EventArgs) Handles BtnSelectAll.Click
         For i As Int16 = 0 To DataGridView1.Rows.Count - 1
-            CType(DataGridView1.Rows(i).Cells("cEncode"), DataGridViewCheckBoxCell).Value = True
+            DataGridView1.Rows(i).Cells("cEncode").Value = True
         Next
     End Sub
 
     Private Sub BtnUnselect_Click(sender As System.Object, e As System.EventArgs) Handles BtnUnselect.Click
         For i As Int16 = 0 To DataGridView1.Rows.Count - 1
-            CType(DataGridView1.Rows(i).Cells("cEncode"), DataGridViewCheckBoxCell).Value = False
+            DataGridView1.Rows(i).Cells("cEncode").Value = False
         Next
     End Sub
 
@@ -361,7 +361,7 @@ Handles DataGridView1.CellClick
             PnlOutput.Visible = True
             PnlPresetFpsVelocity.Enabled = True
             ' Showing PnlOutput changes the layout, so the resize logic is run again.
-            Form1_Resize(Nothing, Nothing)
+            Form2_Resize(Nothing, Nothing)
             If Videos(DataGridView1.CurrentRow.Index).Preset = Preset.As_Original Then
                 FPS.Value = CInt(Videos(DataGridView1.CurrentRow.Index).Framerate)
                 FPS.Enabled = False

@@ -29,11 +29,10 @@ Partial Public Class Form2
     ''' same order as the grid rows.
     ''' </summary>
     Public Function EncodeVideo() As Boolean
-        Dim EncodingCanceled As String = ""
+        Dim Arguments As String = ""
         CancelTiProgress = False
         For i As Integer = 0 To Me.DataGridView1.Rows.Count - 1
             Encoding = True
-            Dim output As String = ""
             Me.DataGridView1.Rows(i).Selected = True
 
             CurrentVideoEncoding = i
@@ -41,7 +40,6 @@ Partial Public Class Form2
             If Videos(i).Progress >= 100 Then Continue For
             Videos(i).EncodingStart = DateAndTime.Now
             Dim v As Video = Videos(i)
-            Dim finishedKeys As New List(Of Integer)
 
 
             'Encoding info
@@ -78,7 +76,7 @@ Partial Public Class Form2
 
             If v.EncodingStartAt > 0 Then cHoraOrigen = " -ss " & Util.SecondsToTime2Digit(Math.Round((v.EncodingStartAt / CInt(v.Framerate)), 2))
 
-            EncodingCanceled = " -i """ & v.File & """"
+            Arguments = " -i """ & v.File & """"
 
             If v.EncodingEndAt < (v.Framerate * v.DurationInSeconds) Then
                 ' -t takes a duration, not an end point: start frame 50 and end frame 300 at 25
@@ -89,16 +87,16 @@ Partial Public Class Form2
 
             ' -ss comes before -i so FFmpeg seeks in the input. -y overwrites an existing output
             ' file without asking.
-            EncodingCanceled = cHoraOrigen & EncodingCanceled & cHoraFin & " -threads " & CPUCores.Value.ToString() & " -y "
+            Arguments = cHoraOrigen & Arguments & cHoraFin & " -threads " & CPUCores.Value.ToString() & " -y "
             ' Rates are compared as rounded integers, so going from 29.97 to 30 adds no -r.
             If CInt(v.Framerate) <> CInt(v.EncodingFramerate) Then
-                EncodingCanceled &= " -r " & v.EncodingFramerate.ToString(Globalization.CultureInfo.InvariantCulture)
+                Arguments &= " -r " & v.EncodingFramerate.ToString(Globalization.CultureInfo.InvariantCulture)
             End If
 
             If v.EncodingVelocity <> 100 Then
                 ' Speed is a percentage: 200 gives setpts=0.5*PTS (half the duration) and
                 ' atempo=2, so audio keeps pace with video.
-                EncodingCanceled &= " -vf ""setpts=" & Math.Round(100 / v.EncodingVelocity, 2).ToString.Replace(",", ".") & "*PTS"" -af ""atempo=" & Math.Round(v.EncodingVelocity / 100, 1).ToString.Replace(",", ".") & """ "
+                Arguments &= " -vf ""setpts=" & Math.Round(100 / v.EncodingVelocity, 2).ToString.Replace(",", ".") & "*PTS"" -af ""atempo=" & Math.Round(v.EncodingVelocity / 100, 1).ToString.Replace(",", ".") & """ "
             End If
             Dim _Audio As String = ""
             Dim _Video As String = ""
@@ -107,7 +105,7 @@ Partial Public Class Form2
             If v.EncodingVelocity = 100 Then _Audio = " -acodec copy "
             If v.EncodingVelocity = 100 Then _Video = " -c:v copy "
 
-            info.Arguments = EncodingCanceled
+            info.Arguments = Arguments
 
             ' FileName stays _ffmpeg unless a case switches it. ProRes 4444 and XDCAM run through
             ' _ffmbc. ProRes profiles 0 to 3 are Proxy, LT, standard and HQ.
@@ -170,7 +168,6 @@ Partial Public Class Form2
 
                 S = sErr.ReadLine()
                 If S.ToLower().Contains("frame=") Then
-                    Dim sTimeRemaining As String
                     S = S.Replace(" ", "")
 
                     Dim ifps As Int32 = S.IndexOf("fps")
@@ -212,17 +209,14 @@ Partial Public Class Form2
                         Dim MSRemain As Long = (TotalFrames - CDbl(frames)) * msPerFrame
 
                         v.EncodingEstimatedSecs = MsTotal / 1000
-                        sTimeRemaining = Util.SecondsToTime((MSRemain / 1000))
                         v.EncodingRemainingSecs = MSRemain / 1000
-
-                        sTimeRemaining = ""
                     End If
                 End If
 
                 ' Cancellation is only checked after each stderr line, so it takes effect at the
                 ' encoder's next output line.
                 If Videos(i).RequestedCancel = True Then
-                    EncodingCanceled = ""
+                    Arguments = ""
                     Videos(i).Progress = 0
                     p.Kill()
                     Videos(i).Encoding = False
@@ -234,9 +228,7 @@ Partial Public Class Form2
             Videos(i).Encoding = False
             Videos(i).EncodingEnd = DateAndTime.Now
             If Videos(i).RequestedCancel = False Then
-                Dim tRes As Int16
-                tRes = DateAndTime.DateDiff(DateInterval.Second, Videos(i).EncodingStart, Videos(i).EncodingEnd)
-                Videos(i).EncodingCompleteInSecs = tRes
+                Videos(i).EncodingCompleteInSecs = DateAndTime.DateDiff(DateInterval.Second, Videos(i).EncodingStart, Videos(i).EncodingEnd)
                 Videos(i).EncodingFinished = True
             End If
             Videos(i).RequestedCancel = False
@@ -312,41 +304,41 @@ Partial Public Class Form2
     End Sub
 
     Public Sub ShowThumbnailStart()
-        Dim ffmpeg2 As New ProcessStartInfo() With {.FileName = _ffmpeg}
+        Dim converter As New ProcessStartInfo() With {.FileName = _ffmpeg}
 
         ' Each call overwrites the same temp file (-y), and WaitForExit blocks the caller until
         ' FFmpeg has written it.
         Dim ThumbnailStartFile As String = myLocalAppDataFolder & "\temp\DalritecThumbnailStart.jpg"
         ' The start label holds "( time )", so the parentheses and spaces are stripped before the
         ' time is passed to -ss. -t 1 -r 1 writes a single 320x240 JPEG.
-        ffmpeg2.Arguments = "  -ss " & LblTimeStart.Text.Trim.Replace("(", "").Replace(")", "").Replace(" ", "") & " -i """ & Videos(Me.DataGridView1.CurrentRow.Index).File & """ -f mjpeg -t 1 -r 1 -y -s 320x240 """ & ThumbnailStartFile & """"
+        converter.Arguments = "  -ss " & LblTimeStart.Text.Trim.Replace("(", "").Replace(")", "").Replace(" ", "") & " -i """ & Videos(Me.DataGridView1.CurrentRow.Index).File & """ -f mjpeg -t 1 -r 1 -y -s 320x240 """ & ThumbnailStartFile & """"
 
-        ffmpeg2.UseShellExecute = False
-        ffmpeg2.RedirectStandardError = True
-        ffmpeg2.CreateNoWindow = True
-        Dim p2 As Process = Process.Start(ffmpeg2)
-        p2.WaitForExit()
-        p2.Close()
+        converter.UseShellExecute = False
+        converter.RedirectStandardError = True
+        converter.CreateNoWindow = True
+        Dim p As Process = Process.Start(converter)
+        p.WaitForExit()
+        p.Close()
 
         ThumbnailStart.ImageLocation = ThumbnailStartFile
     End Sub
 
     Public Sub ShowThumbnail(ByVal Position As String, ByVal Pic As PictureBox)
-        Dim ffmpeg3 As New ProcessStartInfo() With {.FileName = _ffmpeg}
-        Dim ThumbnailEnd As String = myLocalAppDataFolder & "\temp\DalritecThumbnailPos.jpg"
-        ffmpeg3.Arguments = "  -ss " & Position & " -i """ & Videos(Me.DataGridView1.CurrentRow.Index).File & """ -f mjpeg -t 1 -r 1 -y -s 320x240 """ & ThumbnailEnd & """"
-        ffmpeg3.UseShellExecute = False
-        ffmpeg3.RedirectStandardError = True
-        ffmpeg3.CreateNoWindow = True
-        Dim p3 As Process = Process.Start(ffmpeg3)
-        p3.WaitForExit()
-        p3.Close()
+        Dim converter As New ProcessStartInfo() With {.FileName = _ffmpeg}
+        Dim ThumbnailFile As String = myLocalAppDataFolder & "\temp\DalritecThumbnailPos.jpg"
+        converter.Arguments = "  -ss " & Position & " -i """ & Videos(Me.DataGridView1.CurrentRow.Index).File & """ -f mjpeg -t 1 -r 1 -y -s 320x240 """ & ThumbnailFile & """"
+        converter.UseShellExecute = False
+        converter.RedirectStandardError = True
+        converter.CreateNoWindow = True
+        Dim p As Process = Process.Start(converter)
+        p.WaitForExit()
+        p.Close()
 
-        Pic.Load(ThumbnailEnd)
+        Pic.Load(ThumbnailFile)
 
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResizeA.Click
+    Private Sub ResizeA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResizeA.Click
         ResizePictureBox(ThumbnailStart)
 
     End Sub
@@ -419,7 +411,6 @@ Partial Public Class Form2
 
     Private Sub FPS_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FPS.ValueChanged
         If Videos.Count > 0 Then Videos(Me.DataGridView1.CurrentRow.Index).EncodingFramerate = Convert.ToDouble(FPS.Value)
-        Dim s As String = "vaya mierda" & Videos.Count
 
     End Sub
 
@@ -429,14 +420,12 @@ Partial Public Class Form2
     End Sub
 
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbCommonPreset.SelectedIndexChanged
-        Dim IndexElegido As Integer = DirectCast(sender, ComboBox).SelectedIndex
-        Dim ValueElegido As Integer = DirectCast(sender, ComboBox).SelectedValue
+    Private Sub CmbCommonPreset_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbCommonPreset.SelectedIndexChanged
         For i As Integer = 0 To Me.DataGridView1.Rows.Count - 1
             Dim row As DataGridViewRow = DataGridView1.Rows(i)
             ' Applies the chosen preset to every row, not just the selected one. Presets is
             ' indexed by the same position as the combo box.
-            CType(row.Cells("cOutput"), DataGridViewComboBoxCell).Value = Presets(Me.CmbCommonPreset.SelectedIndex).ToString()
+            row.Cells("cOutput").Value = Presets(Me.CmbCommonPreset.SelectedIndex).ToString()
             Videos(i).Preset = DirectCast(sender, ComboBox).SelectedIndex
             If Videos(i).EncodedFileManualSpecified <> True Then SetDefaultDestinationFile(Videos(i))
             If Me.DataGridView1.CurrentRow.Index = i Then
@@ -457,10 +446,5 @@ Partial Public Class Form2
 
     Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-
-End Class
-
-Public Class GridCustomStyle
-    Inherits ProfessionalColorTable
 
 End Class

@@ -1,0 +1,4 @@
+Public Class GridCustomStyle
+    Inherits ProfessionalColorTable
+
+End Class
