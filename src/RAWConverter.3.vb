@@ -36,7 +36,7 @@ Partial Public Class RAWConverter
 
         TxtDestination.Text = Me.Video.RAWPathDestination
         For i = 0 To Me.Video.RAWFiles.Count - 1
-            AddVideoRowWithInfo2(Me.Video.RAWFiles(i))
+            AddRAWFileRow(Me.Video.RAWFiles(i))
         Next
         txtRAWAddAudioFile.Text = Video.RAWAddAudioFile
     End Sub
@@ -112,7 +112,7 @@ Partial Public Class RAWConverter
         End If
 
         ' The layout runs again right away so the buttons and previews match the new window state.
-        Form1_Resize(sender, e)
+        RAWConverter_Resize(sender, e)
     End Sub
 
     Private Sub DataGridView1_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles DataGridView1.ColumnWidthChanged
@@ -134,7 +134,7 @@ Partial Public Class RAWConverter
     End Sub
 
 
-    Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub RAWConverter_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The caption buttons are right-aligned with a 20 px margin and 5 px gaps, for example
         ' Width 1000 with 30 px buttons puts tbClose at 950 and tbMaximize at 915.
         tbClose.Left = Width - tbClose.Width - 20
@@ -180,7 +180,7 @@ Partial Public Class RAWConverter
                 Dim f As New FileInfo(file)
                 ' Filter.Split("|")(1) is the pattern half of the filter. The test is a substring
                 ' match of the extension against that whole pattern list.
-                If OpenFileDialog1.Filter.Split("|")(1).ToString.ToLower.Contains(f.Extension.ToString.ToLower) Then
+                If OpenFileDialog1.Filter.Split("|")(1).ToLower.Contains(f.Extension.ToLower) Then
                     AddVideoRowWithInfo(file)
                 End If
             Next
@@ -208,7 +208,7 @@ Partial Public Class RAWConverter
                     ' too, so "*.tif" also returns .tiff files and "*.jpg" also returns .jpeg
                     ' files. This exact comparison keeps each file to its own pattern, so it is
                     ' added only once.
-                    If Path.GetExtension(FileAux.FullName).ToString.ToLower.Equals(pat.ToLower.Replace("*", "")) Then
+                    If Path.GetExtension(FileAux.FullName).ToLower.Equals(pat.ToLower.Replace("*", "")) Then
                         AddVideoRowWithInfo(FileAux.FullName)
                     End If
                 Next
@@ -301,15 +301,13 @@ Partial Public Class RAWConverter
 
         Dim finalList As New ArrayList
         For Each path As String In fileList
-            Dim pathEx As String = path
-
-            If My.Computer.FileSystem.FileExists(pathEx) Then
-                finalList.Add(pathEx)
-            ElseIf My.Computer.FileSystem.DirectoryExists(pathEx) Then
+            If My.Computer.FileSystem.FileExists(path) Then
+                finalList.Add(path)
+            ElseIf My.Computer.FileSystem.DirectoryExists(path) Then
                 ' An unreadable dropped folder is skipped without a message, and the other dropped
                 ' items are still added.
                 Try
-                    finalList.AddRange(My.Computer.FileSystem.GetFiles(pathEx, FileIO.SearchOption.SearchAllSubDirectories).OrderBy(Function(f) f).ToList()) ' in name order, as on Windows
+                    finalList.AddRange(My.Computer.FileSystem.GetFiles(path, FileIO.SearchOption.SearchAllSubDirectories).OrderBy(Function(f) f).ToList()) ' in name order, as on Windows
                 Catch ex As Exception
 
                 End Try
@@ -341,7 +339,7 @@ Partial Public Class RAWConverter
         CanRemoveItems = True
     End Sub
 
-    Private Sub DataGridView1_CellClick1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+    Private Sub DataGridView1_CellClickPreview(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         If e.RowIndex >= 0 Then
             ' Mono raises CellClick on the press, before its own cell selection clears the row's.
             BeginInvoke(Sub() DataGridView1.Rows(e.RowIndex).Selected = True)
@@ -417,7 +415,7 @@ Partial Public Class RAWConverter
     ''' Same as AddVideoRowWithInfo, but the row goes into listDGVR and the path into strDestination
     ''' instead of the grid and TxtDestination.
     ''' </summary>
-    Public Sub AddVideoRowWithInfoB(ByVal File As String)
+    Public Sub AddVideoRowWithInfoToList(ByVal File As String)
         Dim RAWFile As New RAWFile(File)
 
         Dim row As New DataGridViewRow
@@ -451,7 +449,7 @@ Partial Public Class RAWConverter
     ''' This adds no entry to Video.RAWFiles, because LoadSequence passes files that are already in
     ''' that list. Adding them again would break the row-to-list alignment.
     ''' </summary>
-    Public Sub AddVideoRowWithInfo2(ByVal RAWFile As RAWFile)
+    Public Sub AddRAWFileRow(ByVal RAWFile As RAWFile)
         Dim row As New DataGridViewRow
         row.CreateCells(DataGridView1)
         Try
@@ -486,22 +484,22 @@ Partial Public Class RAWConverter
     Private Sub tiProgress_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tiProgress.Tick
         For i = 0 To DataGridView1.Rows.Count - 1
             If Video.RAWFiles(i).Encoding Then
-                TryCast(DataGridView1.Rows(i).Cells("cStatus"), DataGridViewTextBoxCell).Value = "Encoding"
+                DataGridView1.Rows(i).Cells("cStatus").Value = "Encoding"
             End If
             If Video.RAWFiles(i).EncodingError Then
-                TryCast(DataGridView1.Rows(i).Cells("cStatus"), DataGridViewTextBoxCell).Value = "Error, not encoded"
+                DataGridView1.Rows(i).Cells("cStatus").Value = "Error, not encoded"
             End If
             If Not Video.RAWFiles(i).EncodingCompleted Then
                 AllEncodesCompleted = False
             End If
             If Video.RAWFiles(i).EncodingCompleted Then
-                TryCast(DataGridView1.Rows(i).Cells("cStatus"), DataGridViewTextBoxCell).Value = "Encoded"
+                DataGridView1.Rows(i).Cells("cStatus").Value = "Encoded"
             End If
         Next
 
         Dim FilesLeftToConvert As Integer = TotalFilesToConvert
         For i = 0 To DataGridView1.Rows.Count - 1
-            If TryCast(DataGridView1.Rows(i).Cells("cEncode"), DataGridViewCheckBoxCell).Value = True Then
+            If DataGridView1.Rows(i).Cells("cEncode").Value = True Then
                 If Video.RAWFiles(i).EncodingCompleted Then
                     FilesLeftToConvert -= 1
                 End If
@@ -534,18 +532,15 @@ Partial Public Class RAWConverter
     Private Sub BtnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConvert.Click
         BtnHide_Click(Nothing, Nothing)
         BtnEncode.Enabled = False
-        For i = 0 To DataGridView1.Rows.Count - 1
-
-        Next
 
         ' Polling starts before the workers, so early status changes show in the grid.
         tiProgress.Enabled = True
-        ' Each core value starts one delegate on the thread pool running AsyncConvertImage.
+        ' Each core value starts one delegate on the thread pool running ConvertFiles.
         ' EndInvoke is never called, so results and exceptions from these calls are not observed
         ' here.
-        For cpur = 0 To CPUCores.Value - 1
-            Dim tAsyncConvertImage As Action = AddressOf Me.ConvertFiles
-            Dim voidConvertImage As IAsyncResult = tAsyncConvertImage.BeginInvoke(Nothing, Nothing)
+        For core = 0 To CPUCores.Value - 1
+            Dim convert As Action = AddressOf Me.ConvertFiles
+            convert.BeginInvoke(Nothing, Nothing)
         Next
     End Sub
 

@@ -57,12 +57,12 @@ Partial Public Class RAWConverter
 
     Private Sub BtnSelectAll_Click(sender As Object, e As EventArgs) Handles BtnSelectAll.Click
         For I As Short = 0 To DataGridView1.Rows.Count - 1
-            CType(DataGridView1.Rows(I).Cells("cEncode"), DataGridViewCheckBoxCell).Value = True
+            DataGridView1.Rows(I).Cells("cEncode").Value = True
         Next
     End Sub
     Private Sub BtnUnselect_Click(sender As Object, e As EventArgs) Handles BtnUnselect.Click
         For I As Short = 0 To DataGridView1.Rows.Count - 1
-            CType(DataGridView1.Rows(I).Cells("cEncode"), DataGridViewCheckBoxCell).Value = False
+            DataGridView1.Rows(I).Cells("cEncode").Value = False
         Next
     End Sub
     Private Sub BtnClear_Click(sender As Object, e As EventArgs) Handles BtnClear.Click
@@ -78,7 +78,6 @@ Partial Public Class RAWConverter
         End If
         fd.Description = "Select a directory"
         If fd.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            Dim theoutputfolder As String = fd.SelectedPath
             My.Settings.RAWLastPathAdded = fd.SelectedPath
             TxtDestination.Text = fd.SelectedPath
             ' Forward slashes and a trailing slash are kept because file names are appended
@@ -103,21 +102,21 @@ Partial Public Class RAWConverter
 
         ' A stored value of zero or less means nothing was saved yet. Only the height gets a
         ' fallback, 312.
-        If CType(My.Settings.RAWLastFormWidth, Double) > 0 Then
+        If My.Settings.RAWLastFormWidth > 0 Then
             Me.Width = My.Settings.RAWLastFormWidth
         End If
-        If CType(My.Settings.RAWLastFormHeight, Double) > 0 Then
+        If My.Settings.RAWLastFormHeight > 0 Then
             Me.Height = My.Settings.RAWLastFormHeight
         Else
             Me.Height = 312
         End If
-        If CType(My.Settings.RAWLastTop, Double) > 0 Then
+        If My.Settings.RAWLastTop > 0 Then
             Me.Top = My.Settings.RAWLastTop
         End If
-        If CType(My.Settings.RAWLastLeft, Double) > 0 Then
+        If My.Settings.RAWLastLeft > 0 Then
             Me.Left = My.Settings.RAWLastLeft
         End If
-        If CType(My.Settings.RAWCol1Width, Double) > 0 Then
+        If My.Settings.RAWCol1Width > 0 Then
             DataGridView1.Columns(1).Width = My.Settings.RAWCol1Width
         End If
 
@@ -184,7 +183,7 @@ Partial Public Class RAWConverter
 
         Dim FilesToConvert As Integer = 0 ' every worker counts the same rows
         For I As Integer = 0 To DataGridView1.Rows.Count - 1
-            If (TryCast(DataGridView1.Rows(I).Cells("cEncode"), DataGridViewCheckBoxCell)).Value = True Then
+            If DataGridView1.Rows(I).Cells("cEncode").Value = True Then
                 FilesToConvert = FilesToConvert + 1
             End If
         Next
@@ -204,7 +203,7 @@ Partial Public Class RAWConverter
             If (Not DoPreview) _
                     And (Video.RAWFiles(I).EncodingCompleted _
                     Or Video.RAWFiles(I).Encoding _
-                    Or ((TryCast(DataGridView1.Rows(I).Cells("cEncode"), DataGridViewCheckBoxCell)).Value = False)) Then
+                    Or (DataGridView1.Rows(I).Cells("cEncode").Value = False)) Then
                 Continue For
             End If
 
@@ -276,13 +275,11 @@ Partial Public Class RAWConverter
 
             Dim reader As StreamReader = dcraw.StandardError
 
-            Dim isfirstline As Boolean = True
             Dim line As String
             ' Standard error is read to the end before WaitForExit, because -v makes the decoder
             ' write progress there; waiting first could stall both processes once the pipe buffer
             ' fills.
             Do Until reader.EndOfStream
-                isfirstline = False
                 line = reader.ReadLine
                 If Not DoPreview Then
                     Video.RAWFiles(I).EncodingCompleted = False
@@ -312,18 +309,18 @@ Partial Public Class RAWConverter
                         ' The value runs from after "darkness " to the next comma, so "darkness
                         ' 128, saturation 4095," yields "128". With no comma after it, IndexOf
                         ' returns -1 and Substring throws.
-                        Dim indexof As Integer = line.IndexOf(",", line.IndexOf("darkness "))
-                        Dim indexof2 As Integer = line.IndexOf("darkness ") + "darkness ".Length
-                        autodarkness = line.Substring(indexof2, indexof - indexof2)
+                        Dim valueEnd As Integer = line.IndexOf(",", line.IndexOf("darkness "))
+                        Dim valueStart As Integer = line.IndexOf("darkness ") + "darkness ".Length
+                        autodarkness = line.Substring(valueStart, valueEnd - valueStart)
                         ud_k.Value = autodarkness
                     End If
 
                     If line.Contains("saturation ") Then
                         ' Same slicing as for darkness: the text after "saturation " up to the
                         ' next comma.
-                        Dim indexof As Integer = line.IndexOf(",", line.IndexOf("saturation "))
-                        Dim indexof2 As Integer = line.IndexOf("saturation ") + "saturation ".Length
-                        AutoSaturation = line.Substring(indexof2, indexof - indexof2)
+                        Dim valueEnd As Integer = line.IndexOf(",", line.IndexOf("saturation "))
+                        Dim valueStart As Integer = line.IndexOf("saturation ") + "saturation ".Length
+                        AutoSaturation = line.Substring(valueStart, valueEnd - valueStart)
                         UD_s.Value = AutoSaturation
                     End If
                 End If
@@ -393,7 +390,7 @@ Partial Public Class RAWConverter
         ' Queued paths are consumed: the list is emptied after adding, and FilesProcessed marks
         ' the batch as done.
         For Each path As String In files
-            AddVideoRowWithInfoB(path)
+            AddVideoRowWithInfoToList(path)
         Next
         files.Clear()
         FilesProcessed = True
@@ -534,10 +531,6 @@ Partial Public Class RAWConverter
         End If
         tiPreview.Enabled = False
         tiPreview.Enabled = True
-
-        tiPreview.Enabled = False
-        tiPreview.Enabled = True
-
     End Sub
 
     Private Sub tb_b_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_b.Scroll
@@ -553,7 +546,7 @@ Partial Public Class RAWConverter
         tiPreview.Enabled = True
     End Sub
 
-    Private Sub chk_S_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_S.CheckedChanged
+    Private Sub chk_S_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_S.CheckedChanged
         tiPreview.Enabled = False
         tiPreview.Enabled = True
     End Sub

@@ -62,7 +62,7 @@ Partial Public Class RAWConverter
     tiPreview.Enabled = False
   End Sub
   Sub Preview(ByVal pic As PictureBox)
-    Form1_Resize(Nothing, Nothing)
+    RAWConverter_Resize(Nothing, Nothing)
     If DataGridView1.Rows.Count > 0 Then
       If pic_preview2.Visible = False Then
         pic_preview1.Dock = DockStyle.Fill
@@ -159,7 +159,7 @@ Partial Public Class RAWConverter
     If result = Windows.Forms.DialogResult.OK Then
       For Each f As String In OpenFileDialog3.FileNames
         Dim fc As FileInfo = New FileInfo(f)
-        If "wav,mp3,aac,m4a".ToLower.ToString.Split(",").Contains(fc.Extension.ToLower.Replace(".", "")) Then
+        If "wav,mp3,aac,m4a".Split(",").Contains(fc.Extension.ToLower.Replace(".", "")) Then
           txtRAWAddAudioFile.Text = f
           Video.RAWAddAudioFile = f
         End If

@@ -8,7 +8,7 @@ Public Class RAWFile
     Private _Filename As String
     Private _Extension As String
     Private _FilePath As String
-    Private _Lenght As String
+    Private _Length As String
     Private _FileSize As String
 
 
@@ -61,12 +61,12 @@ Public Class RAWFile
         End Set
     End Property
 
-    Public Property Lenght()
+    Public Property Length()
         Get
-            Return _Lenght
+            Return _Length
         End Get
         Set(value)
-            _Lenght = value
+            _Length = value
         End Set
     End Property
 
@@ -176,9 +176,7 @@ Public Class RAWFile
         Me.Filename = System.IO.Path.GetFileName(Me.File)
         Me.FilePath = Me.File.ToString.Replace(Me.Filename, "")
 
-        Dim myFile As FileInfo = My.Computer.FileSystem.GetFileInfo(RAWFile)
-        Dim sizeInBytes As Long = myFile.Length
-        Me.Filesize = Util.FormatFileSize(sizeInBytes)
+        Me.Filesize = Util.FormatFileSize(My.Computer.FileSystem.GetFileInfo(RAWFile).Length)
 
     End Sub
 
@@ -212,9 +210,7 @@ Public Class RAWFile
 
         Loop
 
-        Dim myFile As FileInfo = My.Computer.FileSystem.GetFileInfo(RAWFile)
-        Dim sizeInBytes As Long = myFile.Length
-        Me.Filesize = Util.FormatFileSize(sizeInBytes)
+        Me.Filesize = Util.FormatFileSize(My.Computer.FileSystem.GetFileInfo(RAWFile).Length)
 
         p.WaitForExit()
         p.Close()

@@ -51,12 +51,10 @@ Public Class cf
 
         ' r2cf returns a 0 val when successfull
 
-        Dim lineout As String
         Dim strCommandLine As String
 
         strCommandLine = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\temp\Dalritec\dalritec_lib10.exe -t" & Cores & " """ & Source & """ """ & System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\temp\Dalritec\cf\" & CFFilename & "n%04d.dpx"
         WshShell.Run(strCommandLine, numHideWindow, blnWaitOnReturn)
-        lineout = ""
 
     End Sub
 
@@ -154,9 +152,9 @@ Public Class cf
                         If fso.FileExists(strOutPutFilePathName) Then fso.DeleteFile(strOutPutFilePathName)
                         lngOption = WshShell.Run(strShell, 1, True)
                         If lngOption = 1 Then
-                            Dim myanswer3 As Microsoft.VisualBasic.MsgBoxResult
-                            myanswer3 = MsgBox("Auto delete the incomplete file (" & strOutPutFilePathName & ")?", MsgBoxStyle.YesNo, "R2CF script")
-                            If myanswer3 = MsgBoxResult.Yes Then
+                            Dim myanswer As Microsoft.VisualBasic.MsgBoxResult
+                            myanswer = MsgBox("Auto delete the incomplete file (" & strOutPutFilePathName & ")?", MsgBoxStyle.YesNo, "R2CF script")
+                            If myanswer = MsgBoxResult.Yes Then
                                 If fso.FileExists(strOutPutFilePathName) Then fso.DeleteFile(strOutPutFilePathName)
                             End If
                         End If
@@ -187,12 +185,10 @@ Public Class cf
     End Function
 
     Public Sub ConvertPath(ByVal strDirectoryPathName, ByVal strOutputPathName)
-        Dim lngSize
-        
-        Dim thisfile, thisfolder, thisfile2, thissubFolder, currentfolder, fileref
+        Dim thisfiles, thisfolder, thisfile, thissubFolder, currentfolder, fileref
         WshShell.CurrentDirectory = strDirectoryPathName
         thisfolder = fso.GetFolder(strDirectoryPathName)
-        thisfile = thisfolder.Files
+        thisfiles = thisfolder.Files
         thissubFolder = thisfolder.SubFolders
         If recursedirectories = 1 Then
             For Each currentfolder In thissubFolder
@@ -204,15 +200,14 @@ Public Class cf
                 End If
             Next
         End If
-        For Each thisfile2 In thisfile
-            Dim fileextentsion
-            fileref = thisfile2.Path
-            fileextentsion = fso.GetExtensionName(fileref)
-            lngSize = 0
-            If fileextentsion = "r3d" Then
+        For Each thisfile In thisfiles
+            Dim fileextension
+            fileref = thisfile.Path
+            fileextension = fso.GetExtensionName(fileref)
+            If fileextension = "r3d" Then
                 ConvertR3D(fileref, strOutputPathName)
             End If
-            If fileextentsion = "R3D" Then
+            If fileextension = "R3D" Then
                 ConvertR3D(fileref, strOutputPathName)
             End If
         Next
