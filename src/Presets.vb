@@ -1,4 +1,4 @@
-Public Class Presets0
+Public Class PresetCollection
     Implements ICollection(Of Preset)
     Private Counter As Integer = 0
 
