@@ -1,4 +1,4 @@
-' Job 11: with "Source is Cineform AVI" checked, a CineForm clip is turned into DPX frames by the
+' With "Source is Cineform AVI" checked, a CineForm clip is turned into DPX frames by the
 ' CineForm converter's stand-in (through cf's scripting objects) and encoded from them.
 Public Class CineformTests
 

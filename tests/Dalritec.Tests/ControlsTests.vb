@@ -1,4 +1,4 @@
-' Jobs 5 to 8 and 12: the main window's controls for presets, frame rate, velocity, thumbnails,
+' The main window's controls for presets, frame rate, velocity, thumbnails,
 ' colour matrix, output resolutions and image sequences, used as the user uses them.
 Public Class ControlsTests
 

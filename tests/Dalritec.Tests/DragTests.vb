@@ -1,4 +1,4 @@
-' Jobs 4 and 10: dropping files and folders on the grid, and dragging the window by its menu bar.
+' Dropping files and folders on the grid, and dragging the window by its menu bar.
 Public Class DragTests
 
     <Fact>

@@ -1,4 +1,4 @@
-' Jobs 13 to 15 through the RAW decoder's stand-in: images are added and cleared, RAW images are
+' RAWConverter through the RAW decoder's stand-in: images are added and cleared, RAW images are
 ' converted to TIFF frames in the destination folder, previewed, and the decoder's settings and
 ' an audio track are picked from their files.
 Public Class RAWConverterTests

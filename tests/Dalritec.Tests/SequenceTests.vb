@@ -1,4 +1,4 @@
-' Jobs 12, 13, 16 and 9 for image sequences: RAWConverter hands a sequence back as one row, the
+' Image sequences: RAWConverter hands a sequence back as one row, the
 ' row's "Images Seq." reopens it for editing, and the row encodes from its frames.
 Public Class SequenceTests
 

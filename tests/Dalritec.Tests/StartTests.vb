@@ -1,4 +1,4 @@
-' Job 1, start: the window opens, the presets are listed, saved settings come back and the
+' Start: the window opens, the presets are listed, saved settings come back and the
 ' bundled tools are written to the tools folder.
 Public Class StartTests
 

@@ -1,4 +1,4 @@
-' Jobs 2, 7 and 9 through the bundled converter's stand-in: adding a video file, its start
+' Through the bundled converter's stand-in: adding a video file, its start
 ' thumbnail, and encoding a trimmed clip to several output presets.
 Public Class VideoTests
 
