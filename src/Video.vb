@@ -42,7 +42,7 @@ Public Class Video
     Private _RequestedCancel As Boolean = False
     Private _ResolutionInt As Resolution
     Private _AspectRatioInt As Resolution
-    Private _OutputResolutions As New Resolutions
+    Private _OutputResolutions As Resolutions
     Private _OutputPresets As Presets
 
     ''' <summary>
