@@ -3,13 +3,6 @@
 ' an audio track are picked from their files.
 Public Class RAWConverterTests
 
-    Private Shared Function FreshFolder(name As String) As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "dalritec-tests", name)
-        If Directory.Exists(folder) Then Directory.Delete(folder, True)
-        Directory.CreateDirectory(folder)
-        Return folder
-    End Function
-
     <Fact>
     Public Sub ConvertingTheSelectedRawImagesWritesTiffFramesAndEnablesOk()
         Dim folder As String = FreshFolder("raw")

@@ -3,9 +3,7 @@
 Public Class SequenceTests
 
     Friend Shared Function MakeFrames(name As String, count As Integer) As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "dalritec-tests", name)
-        If Directory.Exists(folder) Then Directory.Delete(folder, True)
-        Directory.CreateDirectory(folder)
+        Dim folder As String = FreshFolder(name)
         MakeMedia(Path.Combine(name, "f%03d.jpg"), "-f lavfi -i testsrc=size=160x120:rate=24 -frames:v " & count)
         Return folder
     End Function

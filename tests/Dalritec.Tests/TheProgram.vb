@@ -106,6 +106,14 @@ Public Module TheProgram
              End Sub)
     End Sub
 
+    ''' <summary>An empty folder of that name among the test files; what an earlier run left there is gone.</summary>
+    Public Function FreshFolder(name As String) As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "dalritec-tests", name)
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
     ''' <summary>Makes a test clip with Debian's ffmpeg; returns its path.</summary>
     Public Function MakeMedia(name As String, ffmpegArguments As String) As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "dalritec-tests")
