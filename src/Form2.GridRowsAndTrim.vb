@@ -198,7 +198,7 @@ Handles DataGridView1.CellClick
 
     Public Sub SetDefaultDestinationFile(Video As Video)
         ' Only the extension at the end is cut, so a folder name holding the same text stays.
-        Dim Stem As String = Video.File.ToString.Substring(0, Video.File.ToString.Length - Path.GetExtension(Video.File).Length)
+        Dim Stem As String = Path.ChangeExtension(Video.File, Nothing)
         Select Case Video.Preset
             Case Preset.As_Original
                 ' Only the extension is swapped, e.g. D:\clip.mxf with ProRes422 becomes

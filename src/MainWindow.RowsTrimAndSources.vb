@@ -21,7 +21,7 @@ Partial Public Class MainWindow
     ''' </summary>
     Public Sub SetDefaultDestinationFile(ByVal Video As Video)
         ' Only the extension at the end is cut, so a folder name holding the same text stays.
-        Dim Stem As String = Video.File.ToString.Substring(0, Video.File.ToString.Length - IO.Path.GetExtension(Video.File).Length)
+        Dim Stem As String = IO.Path.ChangeExtension(Video.File, Nothing)
         Select Case Video.Preset 'SET DEFAULT OUTPUT FILE DESTINATION & FILENAME
             Case Preset.As_Original
                 Video.EncodedFile = Stem & "_DALRITEC_ASORIG" & Video.Extension
