@@ -176,8 +176,6 @@ Public Class RAWFile
         Me.Filename = System.IO.Path.GetFileName(Me.File)
         Me.FilePath = Me.File.ToString.Replace(Me.Filename, "")
 
-        Me.Filesize = Util.FormatFileSize(My.Computer.FileSystem.GetFileInfo(RAWFile).Length)
-
     End Sub
 
     Public Function Analyze(ByVal RAWFile As String) As Boolean
